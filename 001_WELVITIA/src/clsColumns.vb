@@ -1,0 +1,60 @@
+Imports System.ComponentModel
+Imports System.Windows.Forms
+Public Class clsStatusCell
+    Inherits DataGridViewImageCell
+    ''' <summary>
+    ''' This field is overwritten on every call and holds only the last image formatted.
+    ''' </summary>
+    Dim cellImage As Image
+
+    Public Sub New()
+        'Must set this value type because Background colour is declared from it
+        Me.ValueType = GetType(String)
+    End Sub
+
+    ''' <summary>
+    ''' Codes arrive as strings. "0" and "2" share the inhalation icon. DBNull and unknown codes get
+    ''' the blank icon.
+    ''' </summary>
+    Protected Overrides Function GetFormattedValue(ByVal value As Object, ByVal rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, ByVal valueTypeConverter As TypeConverter, ByVal formattedValueTypeConverter As TypeConverter, ByVal context As DataGridViewDataErrorContexts) As Object
+        If value IsNot DBNull.Value Then
+            Select Case value
+                Case "0", "2"
+                    ' Keys are looked up in frmMain's ImageList1, and a missing key yields
+                    ' Nothing.
+                    cellImage = frmMain.ImageList1.Images("tih.gif")
+                    cellStyle.BackColor = Color.FromArgb(153, 204, 153)
+                    cellStyle.SelectionBackColor = Color.DarkSeaGreen
+                Case "1"
+                    cellImage = frmMain.ImageList1.Images("water.gif")
+                    cellStyle.BackColor = Color.FromArgb(153, 204, 153)
+                    cellStyle.SelectionBackColor = Color.DarkSeaGreen
+                Case "3"
+                    cellImage = frmMain.ImageList1.Images("chemical.gif")
+                    cellStyle.BackColor = Color.FromArgb(153, 204, 153)
+                    cellStyle.SelectionBackColor = Color.DarkSeaGreen
+                ' The style colours are left untouched here, so blank cells keep the default
+                ' background.
+                Case Else
+                    cellImage = frmMain.ImageList1.Images("blank.gif")
+            End Select
+
+        Else
+            cellImage = frmMain.ImageList1.Images("blank.gif")
+        End If
+        Return cellImage
+    End Function
+End Class
+
+Public Class clsStatusColumn
+    Inherits System.Windows.Forms.DataGridViewImageColumn
+
+    Public Sub New()
+        Me.CellTemplate = New clsStatusCell
+        Me.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+
+        'Must say the type here because other wise value type in celltemplate gets overridden
+        'and back colour is missing for other images that need not be shown
+        Me.ValueType = GetType(Image)
+    End Sub
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtSearchInfo As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LanguageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnglishToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FrenchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpanishToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetLanguageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnitsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImperialToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MetricToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetUnitsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tstxtSearch As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnPlacards As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnYellowOrder As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsbtnUnits As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents cmsHistory As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ERGToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents imglstplacardbtns As System.Windows.Forms.ImageList
+    Friend WithEvents picIzone As System.Windows.Forms.PictureBox
+    Friend WithEvents picBLEVE As System.Windows.Forms.PictureBox
+    Friend WithEvents picZone As System.Windows.Forms.PictureBox
+    Friend WithEvents ppreviewGuide As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents pdocGuide As System.Drawing.Printing.PrintDocument
+    Friend WithEvents tsbtnBlueOrder As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnOrangePage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnRail As ToolStripButton
+    Friend WithEvents tsbtnRoad As ToolStripButton
+    Friend WithEvents tsbtnTIH As ToolStripButton
+    Friend WithEvents tsbtnWater As ToolStripButton
+    Friend WithEvents tsbtnChemical As ToolStripButton
+    Friend WithEvents tsbtnTable3 As ToolStripButton
+    Friend WithEvents tsbtnClearSearch As ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents tsbtnAdvSearch As ToolStripButton
+    Friend WithEvents pnlSearch As Panel
+    Friend WithEvents lblField As Label
+    Friend WithEvents lblcmbUNTable3 As Label
+    Friend WithEvents btnClearSearch As Button
+    Friend WithEvents rdaAnd As RadioButton
+End Class

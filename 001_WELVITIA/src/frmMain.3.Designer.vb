@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rdaOr As System.Windows.Forms.RadioButton
+    Friend WithEvents lblCriteria As System.Windows.Forms.Label
+    Friend WithEvents txtCriteria As System.Windows.Forms.TextBox
+    Friend WithEvents btnAdd As System.Windows.Forms.Button
+    Friend WithEvents cmbSearchField As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbUNTable3 As System.Windows.Forms.ComboBox
+    Friend WithEvents btnCloseSearch As System.Windows.Forms.Button
+    Friend WithEvents HowToUseERGToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ppreviewWhite As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents pdocWhite As System.Drawing.Printing.PrintDocument
+    Friend WithEvents tslblSearch As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents cmsDataGridView As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiShowAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents timerSearch As System.Windows.Forms.Timer
+    Friend WithEvents lblAddInfo As System.Windows.Forms.Label
+    Friend WithEvents txtSearchCriteria As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tabHistory As System.Windows.Forms.TabPage
+    Friend WithEvents trvHistory As System.Windows.Forms.TreeView
+    Friend WithEvents tabChemical As System.Windows.Forms.TabPage
+    Friend WithEvents dgvChemical As System.Windows.Forms.DataGridView
+    Friend WithEvents tabWater As System.Windows.Forms.TabPage
+    Friend WithEvents dgvWater As System.Windows.Forms.DataGridView
+    Friend WithEvents tabTIH As System.Windows.Forms.TabPage
+    Friend WithEvents UcTIH2 As WELVITIA.ucTable1
+    Friend WithEvents tabGuidePage As System.Windows.Forms.TabPage
+    Friend WithEvents lblFootnote As System.Windows.Forms.Label
+    Friend WithEvents lblGuidePageList As System.Windows.Forms.Label
+    Friend WithEvents rtbGuidePage As WELVITIA.RichTextBoxPrintCtrl
+    Friend WithEvents lstGuidePages As System.Windows.Forms.ListBox
+    Friend WithEvents UcTIH1 As WELVITIA.TIH
+    Friend WithEvents UcGuidePageTitle1 As WELVITIA.ucGuidePageTitle
+    Friend WithEvents tabPlacards As System.Windows.Forms.TabPage
+    Friend WithEvents pnlRail As System.Windows.Forms.Panel
+    Friend WithEvents pnlPlacards1 As System.Windows.Forms.Panel
+    Friend WithEvents pnlRoad As System.Windows.Forms.Panel
+    Friend WithEvents pnlPlacards2 As System.Windows.Forms.Panel
+    Friend WithEvents picLarge As System.Windows.Forms.PictureBox
+    Friend WithEvents lblTextLarge As System.Windows.Forms.Label
+    Friend WithEvents btnPlacards2 As System.Windows.Forms.Button
+    Friend WithEvents btnRail1 As System.Windows.Forms.Button
+    Friend WithEvents btnPlacards1 As System.Windows.Forms.Button
+    Friend WithEvents tabWhitePages As System.Windows.Forms.TabPage
+    Friend WithEvents lblFloat As System.Windows.Forms.Label
+    Friend WithEvents pnlTOC As System.Windows.Forms.Panel
+    Friend WithEvents lblTOC As System.Windows.Forms.Label
+    Friend WithEvents pnlDocument As System.Windows.Forms.Panel
+    Friend WithEvents txtxtDocument As NorvoZo.TextControl
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tabTable3 As System.Windows.Forms.TabPage
+    Friend WithEvents dgvTable3 As System.Windows.Forms.DataGridView
+End Class
