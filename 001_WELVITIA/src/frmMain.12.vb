@@ -72,15 +72,15 @@ Partial Public Class frmMain
                         Case "no"
                             ' Paths are relative to the working directory. Image.FromFile keeps
                             ' the file open for as long as the image exists.
-                            .ERGImage = Drawing.Image.FromFile("english\" & rowERGImages("image_file_name").ToString)
+                            .ERGImage = Drawing.Image.FromFile("english/" & rowERGImages("image_file_name").ToString)
                         Case "yes"
                             Select Case selectedLanguage
                                 Case "ENG"
-                                    .ERGImage = Drawing.Image.FromFile("english\" & rowERGImages("image_file_name").ToString)
+                                    .ERGImage = Drawing.Image.FromFile("english/" & rowERGImages("image_file_name").ToString)
                                 Case "FRA"
-                                    .ERGImage = Drawing.Image.FromFile("francais\" & rowERGImages("image_file_name").ToString)
+                                    .ERGImage = Drawing.Image.FromFile("francais/" & rowERGImages("image_file_name").ToString)
                                 Case "SPA"
-                                    .ERGImage = Drawing.Image.FromFile("espanol\" & rowERGImages("image_file_name").ToString)
+                                    .ERGImage = Drawing.Image.FromFile("espanol/" & rowERGImages("image_file_name").ToString)
                             End Select
                     End Select
                     .ERGLarge = New Size(CInt(Val(rowERGImages("image_size_large_x"))), CInt(Val(rowERGImages("image_size_large_y"))))

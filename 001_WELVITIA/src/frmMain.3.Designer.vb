@@ -27,7 +27,7 @@ Partial Class frmMain
     Friend WithEvents tabWater As System.Windows.Forms.TabPage
     Friend WithEvents dgvWater As System.Windows.Forms.DataGridView
     Friend WithEvents tabTIH As System.Windows.Forms.TabPage
-    Friend WithEvents UcTIH2 As WELVITIA.ucTable1
+    Friend WithEvents UcTIH2 As WELVITIA.TIH
     Friend WithEvents tabGuidePage As System.Windows.Forms.TabPage
     Friend WithEvents lblFootnote As System.Windows.Forms.Label
     Friend WithEvents lblGuidePageList As System.Windows.Forms.Label

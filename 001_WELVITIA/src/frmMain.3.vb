@@ -309,9 +309,9 @@ Partial Public Class frmMain
 
                 ' Image.FromFile throws if the file is missing, and this call is outside any Try.
                 ' The file stays open for as long as the image is in use.
-                picZone.Image = Image.FromFile(Application.StartupPath & "\english\pazone.gif")
-                picIzone.Image = Image.FromFile(Application.StartupPath & "\english\izone.gif")
-                picBLEVE.Image = Image.FromFile(Application.StartupPath & "\english\BLEVETable.JPG")
+                picZone.Image = Image.FromFile(Application.StartupPath & "/english/pazone.gif")
+                picIzone.Image = Image.FromFile(Application.StartupPath & "/english/izone.gif")
+                picBLEVE.Image = Image.FromFile(Application.StartupPath & "/english/BLEVETable.JPG")
 
                 btnAdd.Text = "Add"
                 btnClearSearch.Text = "Clear"
@@ -711,9 +711,9 @@ Partial Public Class frmMain
 
                 ToolStripStatusLabel1.Text = "Chargement des pages guides en memoire"
 
-                picZone.Image = Image.FromFile(Application.StartupPath & "\francais\pazone.gif")
-                picIzone.Image = Image.FromFile(Application.StartupPath & "\francais\izone.gif")
-                picBLEVE.Image = Image.FromFile(Application.StartupPath & "\francais\BLEVETable.JPG")
+                picZone.Image = Image.FromFile(Application.StartupPath & "/francais/pazone.gif")
+                picIzone.Image = Image.FromFile(Application.StartupPath & "/francais/izone.gif")
+                picBLEVE.Image = Image.FromFile(Application.StartupPath & "/francais/BLEVETable.JPG")
 
                 tmpStrip = New clsTOCEntry
                 tmpStrip.DisplayText = "Documents d’expédition"
@@ -1100,9 +1100,9 @@ Partial Public Class frmMain
 
                 ToolStripStatusLabel1.Text = "Guía de Páginas carga en la memoria"
 
-                picZone.Image = Image.FromFile(Application.StartupPath & "\espanol\pazone.gif")
-                picIzone.Image = Image.FromFile(Application.StartupPath & "\espanol\izone.gif")
-                picBLEVE.Image = Image.FromFile(Application.StartupPath & "\espanol\BLEVETable.JPG")
+                picZone.Image = Image.FromFile(Application.StartupPath & "/espanol/pazone.gif")
+                picIzone.Image = Image.FromFile(Application.StartupPath & "/espanol/izone.gif")
+                picBLEVE.Image = Image.FromFile(Application.StartupPath & "/espanol/BLEVETable.JPG")
 
                 tmpStrip = New clsTOCEntry
                 tmpStrip.DisplayText = "Documentos (papeles) de embarque"

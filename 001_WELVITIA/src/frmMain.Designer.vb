@@ -106,7 +106,7 @@ Partial Class frmMain
         Me.TIIPADInfo2 = New System.Windows.Forms.Label()
         Me.TIIPADInfo = New System.Windows.Forms.Label()
         Me.dgvTable1 = New System.Windows.Forms.DataGridView()
-        Me.UcTIH2 = New WELVITIA.ucTable1()
+        Me.UcTIH2 = New WELVITIA.TIH()
         Me.tabGuidePage = New System.Windows.Forms.TabPage()
         Me.lblFootnote = New System.Windows.Forms.Label()
         Me.lblGuidePageList = New System.Windows.Forms.Label()

@@ -90,11 +90,11 @@ Public Class frmMessageBox
                     ' previous image.
                     Select Case selectedLanguage
                         Case "ENG"
-                            pbIcon.Image = Bitmap.FromFile("english\msgEnglish.png")
+                            pbIcon.Image = Bitmap.FromFile("english/msgEnglish.png")
                         Case "FRA"
-                            pbIcon.Image = Bitmap.FromFile("francais\msgFrancais.png")
+                            pbIcon.Image = Bitmap.FromFile("francais/msgFrancais.png")
                         Case "SPA"
-                            pbIcon.Image = Bitmap.FromFile("espanol\msgEspanol.png")
+                            pbIcon.Image = Bitmap.FromFile("espanol/msgEspanol.png")
                     End Select
             End Select
 
