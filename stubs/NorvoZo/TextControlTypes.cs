@@ -5,9 +5,10 @@ using System.Windows.Forms;
 
 namespace NorvoZo
 {
+	// StreamType and BorderStyle take RichTextBox's values, so they pass straight on to it.
 	public enum StreamType
 	{
-		RichTextFormat = RichTextBoxStreamType.RichText
+		RichTextFormat = (int)RichTextBoxStreamType.RichText
 	}
 
 	public enum ViewMode
@@ -17,14 +18,16 @@ namespace NorvoZo
 
 	public enum BorderStyle
 	{
-		FixedSingle = System.Windows.Forms.BorderStyle.FixedSingle
+		FixedSingle = (int)System.Windows.Forms.BorderStyle.FixedSingle
 	}
 
+	// 0, a new control's mode, leaves the document editable.
 	public enum EditMode
 	{
 		ReadOnly = 1
 	}
 
+	// No member is used: frmMain.11 imports the type.
 	public enum SaveFormat
 	{
 	}
