@@ -10,13 +10,13 @@ Public Class frmWelcome
                     .Text = "Emergency Response Guide 2020"
                     ' A relative path resolves against the current working directory, not the
                     ' startup folder.
-                    pbCover.Image = Image.FromFile("english\english.png")
+                    pbCover.Image = Image.FromFile("english/english.png")
                 Case "FRA"
                     .Text = "Guide des mesures d'urgence 2020"
-                    pbCover.Image = Image.FromFile("francais\francais.png")
+                    pbCover.Image = Image.FromFile("francais/francais.png")
                 Case "SPA"
                     .Text = "Guía de Respuesta en Caso de Emergencia 2020"
-                    pbCover.Image = Image.FromFile("espanol\espanol.png")
+                    pbCover.Image = Image.FromFile("espanol/espanol.png")
             End Select
             ' For example, a 323 by 441 image gives a 339 by 504 form.
             .Width = pbCover.Image.Width + 16

@@ -34,6 +34,8 @@ Public Class clsTIH
 
                     TIHDataTable = ERGData.GetDataTable(TIHSQL)
                     TIHDataTable.TableName = "tih"
+                    ' The grid shows the ID number under id_number, as the material table names it.
+                    TIHDataTable.Columns.Add("id_number", GetType(String), "un_number")
 
                     'creates a table info name field to be used when populating the list
                     TIHNameColumn.DataType = GetType(String)

@@ -21,7 +21,7 @@ Public Class MainWindow
     Public ReadOnly Dialogs As New List(Of String)
     ''' <summary>The answer given to the next modal boxes (OK is Yes, Cancel is No).</summary>
     Public Answer As DialogResult = DialogResult.OK
-    Private WithEvents Closer As New Timer With {.Interval = 50}
+    Private WithEvents Closer As New System.Windows.Forms.Timer With {.Interval = 50}
 
     ''' <summary>Runs a test's body on the shared Windows Forms thread.</summary>
     Public Shared Sub Run(body As Action)
