@@ -144,7 +144,9 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub setPrintLanguage(ByRef printPreviewDialogInstance As PrintPreviewDialog)
         printPreviewDialogInstance.ShowIcon = False
-        Dim toolStripCollection As ToolStrip = printPreviewDialogInstance.Controls(1)
+        Dim toolStripCollection As ToolStrip = TryCast(printPreviewDialogInstance.Controls(1), ToolStrip)
+        ' Mono's preview dialog holds a ToolBar there instead, which keeps its own texts.
+        If toolStripCollection Is Nothing Then Exit Sub
         Select Case selectedLanguage
             Case "ENG"
                 printPreviewDialogInstance.Text = "Print preview"

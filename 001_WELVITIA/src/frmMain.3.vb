@@ -1398,6 +1398,11 @@ Partial Public Class frmMain
         dgvTable3.DataSource = dvTable3
         dgvWater.DataSource = dvWater
         dgvChemical.DataSource = dvChemical
+        ' The TIH and Table 3 SQL names its columns in capitals, which the code below reads in
+        ' small letters; Mono's grids find a column only by its exact name.
+        For Each col As DataGridViewColumn In dgvTable1.Columns.Cast(Of DataGridViewColumn).Concat(dgvTable3.Columns.Cast(Of DataGridViewColumn))
+            If col.Name = col.Name.ToUpper Then col.Name = col.Name.ToLower
+        Next
 
         ' The image columns are added after DataSource is set, so they follow the columns the
         ' binding generates. Their DataPropertyName values must match columns in the material

@@ -462,9 +462,7 @@ Partial Public Class frmMain
             .DefaultCellStyle.Font = _defaultDGVFont
             .DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
         End With
-        ' DataGridView column lookup by name ignores case, so this is the same column as
-        ' "guide_number_cd" used below.
-        Dim colGuideNumber As DataGridViewColumn = dgvTable1.Columns("GUIDE_NUMBER_CD")
+        Dim colGuideNumber As DataGridViewColumn = dgvTable1.Columns("guide_number_cd")
         With colGuideNumber
             .DisplayIndex = 1
             .Width = 38

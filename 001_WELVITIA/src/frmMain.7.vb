@@ -244,7 +244,7 @@ Partial Public Class frmMain
                         ' This is a one-point underlined tab running to the 10275 twip stop, drawn
                         ' as a separator line before each subcategory except the first in a
                         ' category.
-                        doc = doc & "\pard\tx10275\cf2\fs1\highlight4\ul\tab\ul0\par" & vbNewLine
+                        doc = doc & "\pard\tx10275\cf2\fs2\highlight4\ul\tab\ul0\par" & vbNewLine
                     End If
                     doc = doc & "\cf2\fs24\highlight3\b " & gs.SubCategory.ToString & "\b0\par" & vbNewLine
 
