@@ -130,6 +130,9 @@ Partial Public Class frmMain
 
         dgvCellstyle2.SelectionBackColor = Color.DarkSeaGreen
         dgvCellstyle2.SelectionForeColor = Color.Black
+        ' .NET fills a grid style's unset text colour with the default; Mono draws it transparent.
+        dgvCellstyle.ForeColor = SystemColors.ControlText
+        dgvCellstyle2.ForeColor = SystemColors.ControlText
 
         '   May not be able to design all the variation in the pages, so we say
         '   set the language and some string have to be set dynamically. 

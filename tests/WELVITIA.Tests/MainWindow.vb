@@ -1,55 +1,55 @@
-Imports System.Collections.Concurrent
 Imports System.Reflection
+Imports System.Runtime.CompilerServices
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Opens frmMain as WELVITIA.exe does, on one thread that every test shares (Mono keeps one
-''' message queue for Windows Forms), answers the modal boxes it raises, and reaches its private
-''' handlers by name.
+''' Opens frmMain as WELVITIA.exe does, answers the modal boxes it raises, and reaches its private
+''' handlers by name. Each test runs in a process of its own started from this folder, so that
+''' Application.StartupPath is the folder that holds WELVITIA.exe and its data, as for the program.
 ''' </summary>
 Public Class MainWindow
     Implements IDisposable
 
-    Private Shared ReadOnly Work As New BlockingCollection(Of Action)
-    Private Shared UIThread As Thread
+    ''' <summary>Set in the test's own process (Program.Main).</summary>
+    Public Shared InTestProcess As Boolean
 
     Public ReadOnly Form As WELVITIA.frmMain
     ''' <summary>The text of each modal box, in the order the program raised them.</summary>
     Public ReadOnly Dialogs As New List(Of String)
+    ''' <summary>Exceptions that reached Windows Forms' own handler while the program ran.</summary>
+    Public ReadOnly Errors As New List(Of Exception)
     ''' <summary>The answer given to the next modal boxes (OK is Yes, Cancel is No).</summary>
     Public Answer As DialogResult = DialogResult.OK
     Private WithEvents Closer As New System.Windows.Forms.Timer With {.Interval = 50}
 
-    ''' <summary>Runs a test's body on the shared Windows Forms thread.</summary>
-    Public Shared Sub Run(body As Action)
-        SyncLock Work
-            If UIThread Is Nothing Then
-                UIThread = New Thread(Sub()
-                                          For Each item In Work.GetConsumingEnumerable()
-                                              item()
-                                          Next
-                                      End Sub) With {.IsBackground = True}
-                UIThread.SetApartmentState(ApartmentState.STA)
-                UIThread.Start()
-            End If
-        End SyncLock
-        Dim failure As ExceptionDispatchInfo = Nothing
-        Using done As New ManualResetEventSlim
-            Work.Add(Sub()
-                         Try
-                             body()
-                         Catch ex As Exception
-                             failure = ExceptionDispatchInfo.Capture(ex)
-                         Finally
-                             done.Set()
-                         End Try
-                     End Sub)
-            done.Wait()
+    ''' <summary>
+    ''' Runs the calling test's body on a main window opened as on a first run, in a process of
+    ''' its own; fails the test on an exception, also one the program's events raised.
+    ''' </summary>
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Public Shared Sub Run(body As Action(Of MainWindow))
+        If InTestProcess Then
+            Using main As New MainWindow
+                body(main)
+                main.Pump()
+                If main.Errors.Count > 0 Then ExceptionDispatchInfo.Capture(main.Errors(0)).Throw()
+            End Using
+            Return
+        End If
+        Dim test = New StackFrame(1).GetMethod()
+        Dim folder = AppDomain.CurrentDomain.BaseDirectory
+        Dim start As New ProcessStartInfo("mono", String.Format("--debug ""{0}"" {1} {2}", Path.Combine(folder, "WELVITIA.Tests.exe"), test.DeclaringType.FullName, test.Name)) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = folder}
+        Using child = Process.Start(start)
+            Dim output = child.StandardOutput.ReadToEndAsync()
+            Dim errors = child.StandardError.ReadToEndAsync()
+            If Not child.WaitForExit(300000) Then child.Kill()
+            child.WaitForExit()
+            Assert.True(child.ExitCode = 0, output.Result & errors.Result)
         End Using
-        If failure IsNot Nothing Then failure.Throw()
     End Sub
 
     ''' <summary>The per-user folder the program copies its databases and defaults into.</summary>
@@ -62,14 +62,25 @@ Public Class MainWindow
     ''' <summary>
     ''' Starts the program as on a first run: no saved defaults or history in the user's folder.
     ''' </summary>
-    Public Sub New()
-        For Each name In {"ERGDefaults.xml", "history2016v2.sdf"}
-            File.Delete(Path.Combine(UserFolder, name))
-        Next
+    Public Sub New(Optional firstRun As Boolean = True)
+        If firstRun Then
+            For Each name In {"ERGDefaults.xml", "history2016v2.sdf"}
+                File.Delete(Path.Combine(UserFolder, name))
+            Next
+        End If
+        AddHandler Application.ThreadException, AddressOf Failed
         Closer.Start()
         Form = New WELVITIA.frmMain
         Form.Show()
-        WaitFor(Function() CBool(Field("pagesLoaded")))
+        Try
+            WaitFor(Function() CBool(Field("pagesLoaded")))
+        Catch ex As TimeoutException
+            Throw New TimeoutException("The guide pages did not load; the program said: " & String.Join(" | ", Dialogs), If(Errors.FirstOrDefault(), ex))
+        End Try
+    End Sub
+
+    Private Sub Failed(sender As Object, e As ThreadExceptionEventArgs)
+        Errors.Add(e.Exception)
     End Sub
 
     Private Sub Closer_Tick(sender As Object, e As EventArgs) Handles Closer.Tick
@@ -86,7 +97,7 @@ Public Class MainWindow
     End Function
 
     ''' <summary>Lets the program's events and background work run until the test's condition holds.</summary>
-    Public Shared Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
+    Public Shared Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 60)
         Dim until = Now.AddSeconds(seconds)
         Do Until condition()
             If Now > until Then Throw New TimeoutException("The program did not get there in time")
@@ -95,8 +106,8 @@ Public Class MainWindow
         Loop
     End Sub
 
+    ''' <summary>Lets the program handle what is waiting in its message queue.</summary>
     Public Sub Pump()
-        WaitFor(Function() True)
         For i = 1 To 20
             Application.DoEvents()
             Thread.Sleep(10)
@@ -135,13 +146,30 @@ Public Class MainWindow
     End Function
 
     Public Shared Function VisibleRows(grid As DataGridView) As List(Of DataGridViewRow)
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).ToList()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible AndAlso Not r.IsNewRow).ToList()
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
+        RemoveHandler Application.ThreadException, AddressOf Failed
+        If Not Form.IsDisposed Then Form.Close()
         Form.Dispose()
         Closer.Stop()
         Pump()
     End Sub
 End Class
+
+''' <summary>The test's own process: runs one test, named by its class and method.</summary>
+Public Module Program
+    Public Function Main(args As String()) As Integer
+        MainWindow.InTestProcess = True
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+        Try
+            Dim testClass = GetType(Program).Assembly.GetType(args(0))
+            testClass.GetMethod(args(1)).Invoke(Activator.CreateInstance(testClass), Nothing)
+            Return 0
+        Catch ex As TargetInvocationException
+            Console.Error.WriteLine(ex.InnerException.ToString())
+            Return 1
+        End Try
+    End Function
+End Module
