@@ -405,6 +405,9 @@ Partial Public Class frmMain
                 Case "BLEVE"
                     UcTIH3.callShowBLEVE()
 
+                Case "table3"
+                    TabControl1.SelectedTab = tabTable3
+
                 Case Else
                     ' Compares the last four characters of the tag with ".rtf". A tag shorter than
                     ' four characters gives Mid a start below 1, which throws and lands in the
