@@ -221,8 +221,13 @@ Partial Public Class frmMain
 
     Private Sub txtxtDocument_HypertextLinkClicked(sender As Object, e As NorvoZo.HypertextLinkEventArgs) Handles txtxtDocument.HypertextLinkClicked
         ' The link target goes straight to Process.Start, so the shell's default handler opens it,
-        ' whether it is a URL or a file.
-        Process.Start(e.HypertextLink.Target)
+        ' whether it is a URL or a file. Mono's shell execute no longer hands a target it cannot
+        ' run to the desktop's opener, so there the target goes to xdg-open itself.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & e.HypertextLink.Target & """")
+        Else
+            Process.Start(e.HypertextLink.Target)
+        End If
 
     End Sub
 
