@@ -43,6 +43,8 @@ Public Class MainWindow
         Dim folder = AppDomain.CurrentDomain.BaseDirectory
         Dim start As New ProcessStartInfo("mono", String.Format("--debug ""{0}"" {1} {2}", Path.Combine(folder, "WELVITIA.Tests.exe"), test.DeclaringType.FullName, test.Name)) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = folder}
+        ' The user's folder lies under this output folder, so test runs from other clones do not share it.
+        start.EnvironmentVariables("XDG_CONFIG_HOME") = Path.Combine(folder, "user")
         Using child = Process.Start(start)
             Dim output = child.StandardOutput.ReadToEndAsync()
             Dim errors = child.StandardError.ReadToEndAsync()
