@@ -130,9 +130,12 @@ Partial Public Class frmMain
 
         dgvCellstyle2.SelectionBackColor = Color.DarkSeaGreen
         dgvCellstyle2.SelectionForeColor = Color.Black
-        ' .NET fills a grid style's unset text colour with the default; Mono draws it transparent.
+        ' .NET fills a grid style's unset text colour and font with the default; Mono draws the
+        ' colour transparent and cannot size a row whose hidden cells have no font.
         dgvCellstyle.ForeColor = SystemColors.ControlText
         dgvCellstyle2.ForeColor = SystemColors.ControlText
+        dgvCellstyle.Font = dgvBlue.Font
+        dgvCellstyle2.Font = dgvBlue.Font
 
         '   May not be able to design all the variation in the pages, so we say
         '   set the language and some string have to be set dynamically. 
@@ -1395,6 +1398,12 @@ Partial Public Class frmMain
         ' FormatDGV stays False while the grids are bound, styled, extended with the image columns
         ' and history is loaded. It is switched back on only after that.
         FormatDGV = False
+
+        ' Mono's grids make their columns again when their window is made, which for a grid on a
+        ' tab not yet shown comes later and undoes the formatting below; make the windows now.
+        For Each grid As DataGridView In {dgvBlue, dgvTable1, dgvTable3, dgvWater, dgvChemical}
+            grid.Handle.ToString()
+        Next
 
         dgvBlue.DataSource = dvMaterial
         dgvTable1.DataSource = dvTIH
