@@ -13,7 +13,7 @@ Public Class TIH
     Public Event ShowIZone()
     Public Event ShowZone()
     ''' <summary>
-    ''' The event is declared here, but no shown code raises it.
+    ''' Raised when a gas in the list is double-clicked.
     ''' </summary>
     Public Event ProductSelected(ByVal m_waterGas As libERG.clsDangerousGood)
     Public Event ParentSelected()
@@ -557,6 +557,14 @@ Public Class TIH
             m_Zone = True
         End If
         RaiseEvent ShowZone()
+    End Sub
+
+    ''' <summary>
+    ''' The list selects nothing (SelectionMode None), so the gas is the one under the pointer.
+    ''' </summary>
+    Private Sub lstProducts_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles lstProducts.MouseDoubleClick
+        Dim index As Integer = lstProducts.IndexFromPoint(e.Location)
+        If index >= 0 Then RaiseEvent ProductSelected(CType(lstProducts.Items(index), ListDG).DangerousGood)
     End Sub
 
     ''' <summary>

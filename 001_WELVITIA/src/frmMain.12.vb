@@ -530,7 +530,7 @@ Partial Public Class frmMain
 
 #End Region
 
-    Private Sub UcTIH1_ParentSelected()
+    Private Sub UcTIH1_ParentSelected() Handles UcTIH1.ParentSelected
         Dim parentGood As libERG.clsDangerousGood
         ' Pop on an empty Stack throws, so this must follow a ProductSelected that pushed the
         ' parent.
