@@ -1490,11 +1490,13 @@ Partial Public Class frmMain
         IncrementProgress(100)
 
         ' PrintDocument margins are in hundredths of an inch, so these give 0.4 inch at the sides
-        ' and 0.5 inch at the top and bottom.
-        pdocGuide.DefaultPageSettings.Margins.Left = 40
-        pdocGuide.DefaultPageSettings.Margins.Right = 40
-        pdocGuide.DefaultPageSettings.Margins.Top = 50
-        pdocGuide.DefaultPageSettings.Margins.Bottom = 50
+        ' and 0.5 inch at the top and bottom. Mono's page settings throw with no printer installed.
+        If Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
+            pdocGuide.DefaultPageSettings.Margins.Left = 40
+            pdocGuide.DefaultPageSettings.Margins.Right = 40
+            pdocGuide.DefaultPageSettings.Margins.Top = 50
+            pdocGuide.DefaultPageSettings.Margins.Bottom = 50
+        End If
 
         ' Setting these locals to Nothing does not remove the columns from dgvBlue, which still
         ' holds them. imgPadding becomes 0.
