@@ -34,8 +34,6 @@ Public Class clsTIH
 
                     TIHDataTable = ERGData.GetDataTable(TIHSQL)
                     TIHDataTable.TableName = "tih"
-                    ' The grid shows the ID number under id_number, as the material table names it.
-                    TIHDataTable.Columns.Add("id_number", GetType(String), "un_number")
 
                     'creates a table info name field to be used when populating the list
                     TIHNameColumn.DataType = GetType(String)
@@ -62,6 +60,9 @@ Public Class clsTIH
                     TIHInfoColumn.ColumnName = "LIIMPERIALU"
 
                     TIHDataTable.Columns.Add(TIHInfoColumn)
+                    ' The grid shows the ID number under id_number, as the material table names it. It
+                    ' comes last, so the grid's cell merging keeps its column numbers.
+                    TIHDataTable.Columns.Add("id_number", GetType(String), "un_number")
 
 
                 Catch ex As Exception
