@@ -130,9 +130,12 @@ Partial Public Class frmMain
 
         dgvCellstyle2.SelectionBackColor = Color.DarkSeaGreen
         dgvCellstyle2.SelectionForeColor = Color.Black
-        ' .NET fills a grid style's unset text colour with the default; Mono draws it transparent.
+        ' .NET fills a grid style's unset text colour and font with the default; Mono draws the
+        ' colour transparent and cannot size a row whose hidden cells have no font.
         dgvCellstyle.ForeColor = SystemColors.ControlText
         dgvCellstyle2.ForeColor = SystemColors.ControlText
+        dgvCellstyle.Font = dgvBlue.Font
+        dgvCellstyle2.Font = dgvBlue.Font
 
         '   May not be able to design all the variation in the pages, so we say
         '   set the language and some string have to be set dynamically. 
