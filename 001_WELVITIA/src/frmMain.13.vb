@@ -408,7 +408,7 @@ Partial Public Class frmMain
     ''' Labels are compared exactly as displayed in all three languages. For guide and ID fields AND
     ''' is disabled and OR is forced; names allow either.
     ''' </summary>
-    Private Sub cmbSearchField_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbSearchField_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSearchField.SelectedIndexChanged
         Select Case cmbSearchField.Text
             Case "Name of Material", "Nom de la matière", "Nombre del material"
                 rdaOr.Enabled = True
