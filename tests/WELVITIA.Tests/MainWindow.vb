@@ -142,6 +142,14 @@ Public Class MainWindow
         Handle(If(handler, grid.Name & "_CellMouseDoubleClick"), grid, New DataGridViewCellMouseEventArgs(0, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
     End Sub
 
+    ''' <summary>
+    ''' Raises a control's event through its protected On... method, as Windows Forms does: for a
+    ''' control with no PerformClick (a label, a picture) or an event a test cannot cause otherwise.
+    ''' </summary>
+    Public Shared Sub Raise(control As Control, method As String, e As EventArgs)
+        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
     ''' <summary>The first visible row whose column holds the value.</summary>
     Public Shared Function RowOf(grid As DataGridView, column As String, value As String) As Integer
         Return grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Visible AndAlso r.Cells(column).Value.ToString = value).Index

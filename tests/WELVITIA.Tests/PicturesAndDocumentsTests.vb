@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Jobs 10 (placards, rail cars and road trailers), 11 (white pages) and 16 (Help menu).
 ''' </summary>
@@ -21,7 +19,7 @@ Public Class PicturesAndDocumentsTests
                            Assert.True(f.pnlRoad.Visible)
                            Dim heading = f.pnlRoad.Controls.OfType(Of Label).First(Function(l) l.Text = "ROAD TRAILER IDENTIFICATION CHART")
                            ' Hovering a caption shows its text enlarged.
-                           Raise(heading, "OnMouseHover", EventArgs.Empty)
+                           MainWindow.Raise(heading, "OnMouseHover", EventArgs.Empty)
                            Assert.True(f.lblTextLarge.Visible)
                            Assert.Equal(heading.Text, f.lblTextLarge.Text)
                            f.btnRail2.PerformClick()
@@ -31,12 +29,12 @@ Public Class PicturesAndDocumentsTests
                            ' Hovering the toxic placard (guide 123) shows it enlarged beside the panel.
                            f.btnPlacards1.PerformClick()
                            Dim toxic = pictures.First(Function(p) p.GuideNumber = 123)
-                           Raise(toxic.picOne, "OnMouseHover", EventArgs.Empty)
+                           MainWindow.Raise(toxic.picOne, "OnMouseHover", EventArgs.Empty)
                            Assert.True(f.picLarge.Visible)
                            Assert.Same(toxic.Picture, f.picLarge.Image)
                            Assert.True(f.picLarge.Width > toxic.Width)
                            ' A double-click opens guide 123's page.
-                           Raise(toxic.picOne, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+                           MainWindow.Raise(toxic.picOne, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
                            Assert.Same(f.tabGuidePage, f.TabControl1.SelectedTab)
                            Assert.Equal("Guide 123", f.lstGuidePages.Text)
                            Assert.Equal("GUIDE 123", f.UcGuidePageTitle1.Title)
@@ -51,13 +49,13 @@ Public Class PicturesAndDocumentsTests
                            ' The rail car picture links to no guide (-99): a double-click keeps the tab.
                            f.btnRail1.PerformClick()
                            Dim railcar = f.pnlRail.Controls.OfType(Of WELVITIA.PictureControl.ucPic).Single()
-                           Raise(railcar.picOne, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+                           MainWindow.Raise(railcar.picOne, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
                            Assert.Same(f.tabPlacards, f.TabControl1.SelectedTab)
                            ' The enlarged cryogenic trailer opens guide 168 on a double-click.
                            f.btnRoad3.PerformClick()
                            Dim trailer = f.pnlRoad3.Controls.OfType(Of WELVITIA.PictureControl.ucPic).Single()
-                           Raise(trailer.picOne, "OnMouseHover", EventArgs.Empty)
-                           Raise(f.picLarge, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+                           MainWindow.Raise(trailer.picOne, "OnMouseHover", EventArgs.Empty)
+                           MainWindow.Raise(f.picLarge, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
                            Assert.Same(f.tabGuidePage, f.TabControl1.SelectedTab)
                            Assert.Equal("GUIDE 168", f.UcGuidePageTitle1.Title)
                        End Sub)
@@ -69,9 +67,9 @@ Public Class PicturesAndDocumentsTests
                            Dim f = main.Form
                            f.TabControl1.SelectedTab = f.tabWhitePages
                            main.Pump()
-                           Raise(TOCEntry(f, "Shipping Papers (Documents)"), "OnClick", EventArgs.Empty)
+                           MainWindow.Raise(TOCEntry(f, "Shipping Papers (Documents)"), "OnClick", EventArgs.Empty)
                            Assert.Contains("Shipping papers describe each dangerous good", f.txtxtDocument.Text)
-                           Raise(TOCEntry(f, "24-Hour Emergency Response Telephone Numbers"), "OnClick", EventArgs.Empty)
+                           MainWindow.Raise(TOCEntry(f, "24-Hour Emergency Response Telephone Numbers"), "OnClick", EventArgs.Empty)
                            Dim link = "https://www.example.org/emergency"
                            Assert.Contains("More contact points are listed at " & link, f.txtxtDocument.Text)
 
@@ -84,7 +82,7 @@ Public Class PicturesAndDocumentsTests
                            File.WriteAllText(opener, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & handed & """" & vbLf)
                            Process.Start("chmod", "+x """ & opener & """").WaitForExit()
                            Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
-                           Raise(f.txtxtDocument, "OnLinkClicked", New LinkClickedEventArgs(link))
+                           MainWindow.Raise(f.txtxtDocument, "OnLinkClicked", New LinkClickedEventArgs(link))
                            MainWindow.WaitFor(Function() File.Exists(handed) AndAlso File.ReadAllText(handed).Trim() = link, 10)
                        End Sub)
     End Sub
@@ -99,13 +97,13 @@ Public Class PicturesAndDocumentsTests
                            Dim f = main.Form
                            f.TabControl1.SelectedTab = f.tabWhitePages
                            main.Pump()
-                           Raise(TOCEntry(f, "Safety Precautions"), "OnMouseHover", EventArgs.Empty)
+                           MainWindow.Raise(TOCEntry(f, "Safety Precautions"), "OnMouseHover", EventArgs.Empty)
                            Assert.True(f.lblFloat.Visible)
                            Assert.Equal("Safety Precautions", f.lblFloat.Text)
-                           Raise(f.lblFloat, "OnClick", EventArgs.Empty)
+                           MainWindow.Raise(f.lblFloat, "OnClick", EventArgs.Empty)
                            Assert.False(f.lblFloat.Visible)
                            Assert.StartsWith("Safety Precautions", f.txtxtDocument.Text)
-                           Raise(TOCEntry(f, "Table 3 - Initial Isolation"), "OnClick", EventArgs.Empty)
+                           MainWindow.Raise(TOCEntry(f, "Table 3 - Initial Isolation"), "OnClick", EventArgs.Empty)
                            Assert.Same(f.tabTable3, f.TabControl1.SelectedTab)
                        End Sub)
     End Sub
@@ -134,10 +132,5 @@ Public Class PicturesAndDocumentsTests
     Private Shared Function TOCEntry(f As WELVITIA.frmMain, text As String) As Label
         Return f.pnlTOC.Controls.OfType(Of Label).First(Function(l) l.Text.Trim().StartsWith(text))
     End Function
-
-    ''' <summary>Raises a control's event through its protected On... method, as Windows Forms does.</summary>
-    Private Shared Sub Raise(control As Control, method As String, e As EventArgs)
-        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
-    End Sub
 
 End Class

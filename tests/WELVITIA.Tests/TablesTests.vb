@@ -1,14 +1,7 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Jobs 6 to 9: the TIH Table 1, water-reactive Table 2, Table 3 and chemical weapons tabs.
 ''' </summary>
 Public Class TablesTests
-
-    ''' <summary>Clicks a control that has no PerformClick (a label, a picture), as the user would.</summary>
-    Private Shared Sub ClickOn(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
-    End Sub
 
     <Fact>
     Public Sub TihTableListsDistancesInBothUnitsAndShowsZonePictures()
@@ -32,9 +25,9 @@ Public Class TablesTests
                            Assert.False(f.dgvTable1.Columns("simetric").Visible)
 
                            ' The headings open the zone pictures, one at a time; a click in the table closes them.
-                           ClickOn(f.UcTIH2.Label5)
+                           MainWindow.Raise(f.UcTIH2.Label5, "OnClick", EventArgs.Empty)
                            Assert.True(f.picZone.Visible)
-                           ClickOn(f.UcTIH2.Label8)
+                           MainWindow.Raise(f.UcTIH2.Label8, "OnClick", EventArgs.Empty)
                            Assert.True(f.picIzone.Visible)
                            Assert.False(f.picZone.Visible)
                            main.Handle("dgvTIH_CellMouseClick", f.dgvTable1, New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
@@ -63,7 +56,7 @@ Public Class TablesTests
 
                            ' Go to the second gas, then back to the material.
                            Dim second = gases.GetItemRectangle(1)
-                           GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(gases, {New MouseEventArgs(MouseButtons.Left, 2, second.X + 2, second.Y + 2, 0)})
+                           MainWindow.Raise(gases, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, second.X + 2, second.Y + 2, 0))
                            main.Pump()
                            Assert.Equal("GUIDE 125", f.UcGuidePageTitle1.Title)
                            Assert.Equal("Sulfaxine", f.UcTIH1.rtbMaterial.Text)
@@ -99,9 +92,9 @@ Public Class TablesTests
 
                            ' The BLEVE table opens over the window and closes on a click.
                            f.lblFloat.Tag = "BLEVE"
-                           ClickOn(f.lblFloat)
+                           MainWindow.Raise(f.lblFloat, "OnClick", EventArgs.Empty)
                            Assert.True(f.picBLEVE.Visible)
-                           ClickOn(f.picBLEVE)
+                           MainWindow.Raise(f.picBLEVE, "OnClick", EventArgs.Empty)
                            Assert.False(f.picBLEVE.Visible)
 
                            ' Back to the material's guide page, and from there to Table 3 again.
