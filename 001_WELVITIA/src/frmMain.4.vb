@@ -85,6 +85,21 @@ Partial Public Class frmMain
         cellValue = Nothing
     End Sub
 
+    ''' <summary>
+    ''' Moves a column to a display position as .NET does, the columns between shifting by one.
+    ''' Mono puts it beside the column already at that position, on either side; the display order
+    ''' is then laid anew, each column in turn set past the last.
+    ''' </summary>
+    Private Sub SetDisplayIndex(column As DataGridViewColumn, index As Integer)
+        column.DisplayIndex = index
+        If column.DisplayIndex = index Then Return
+        Dim order = column.DataGridView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c IsNot column).OrderBy(Function(c) c.DisplayIndex).ToList()
+        order.Insert(index, column)
+        For Each c In order
+            c.DisplayIndex = order.Count
+        Next
+    End Sub
+
     Private Sub formatDGVBlue()
         Debug.WriteLine("Start formatDGVBlue " & Now.TimeOfDay.ToString)
         With dgvBlue
@@ -102,21 +117,21 @@ Partial Public Class frmMain
         End With
 
         Dim colDangerousGoodName As DataGridViewColumn = dgvBlue.Columns("dangerous_good_name_txt")
-        colDangerousGoodName.DisplayIndex = 0
+        SetDisplayIndex(colDangerousGoodName, 0)
         ' This width is replaced by the 600 set further down, which is the one in effect.
         colDangerousGoodName.Width = 500
         colDangerousGoodName.DefaultCellStyle.Font = _defaultDGVFont
 
         Dim colGuideNumberCD As DataGridViewColumn = dgvBlue.Columns("guide_number_cd")
-        colGuideNumberCD.DisplayIndex = 2
+        SetDisplayIndex(colGuideNumberCD, 2)
         colGuideNumberCD.DefaultCellStyle.Font = _defaultDGVFont
 
-        dgvBlue.Columns("polymerization").DisplayIndex = 3
+        SetDisplayIndex(dgvBlue.Columns("polymerization"), 3)
         dgvBlue.Columns("polymerization").HeaderText = "P"
         dgvBlue.Columns("polymerization").Width = 20
 
         Dim colIDNUMBER As DataGridViewColumn = dgvBlue.Columns("id_number")
-        colIDNUMBER.DisplayIndex = 4
+        SetDisplayIndex(colIDNUMBER, 4)
         colIDNUMBER.Width = 50
         colIDNUMBER.DefaultCellStyle.Font = _defaultDGVFont
 
@@ -379,12 +394,12 @@ Partial Public Class frmMain
                     .Columns("lpnmetric").Width = 70
                     ' Distances always occupy display positions 3 to 8, after ID (0), guide (1)
                     ' and description (2) set below.
-                    .Columns("simetric").DisplayIndex = 3
-                    .Columns("spdmetric").DisplayIndex = 4
-                    .Columns("spnmetric").DisplayIndex = 5
-                    .Columns("limetric").DisplayIndex = 6
-                    .Columns("lpdmetric").DisplayIndex = 7
-                    .Columns("lpnmetric").DisplayIndex = 8
+                    SetDisplayIndex(.Columns("simetric"), 3)
+                    SetDisplayIndex(.Columns("spdmetric"), 4)
+                    SetDisplayIndex(.Columns("spnmetric"), 5)
+                    SetDisplayIndex(.Columns("limetric"), 6)
+                    SetDisplayIndex(.Columns("lpdmetric"), 7)
+                    SetDisplayIndex(.Columns("lpnmetric"), 8)
                     .Columns("simetric").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
                     .Columns("spdmetric").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
                     .Columns("spnmetric").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
@@ -425,12 +440,12 @@ Partial Public Class frmMain
                     .Columns("liimperialu").Width = 75
                     .Columns("lpdimperial").Width = 75
                     .Columns("lpnimperial").Width = 75
-                    .Columns("siimperialu").DisplayIndex = 3
-                    .Columns("spdimperial").DisplayIndex = 4
-                    .Columns("spnimperial").DisplayIndex = 5
-                    .Columns("liimperialu").DisplayIndex = 6
-                    .Columns("lpdimperial").DisplayIndex = 7
-                    .Columns("lpnimperial").DisplayIndex = 8
+                    SetDisplayIndex(.Columns("siimperialu"), 3)
+                    SetDisplayIndex(.Columns("spdimperial"), 4)
+                    SetDisplayIndex(.Columns("spnimperial"), 5)
+                    SetDisplayIndex(.Columns("liimperialu"), 6)
+                    SetDisplayIndex(.Columns("lpdimperial"), 7)
+                    SetDisplayIndex(.Columns("lpnimperial"), 8)
                     .Columns("siimperialu").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
                     .Columns("spdimperial").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
                     .Columns("spnimperial").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
@@ -450,21 +465,21 @@ Partial Public Class frmMain
 
         Dim colDescription As DataGridViewColumn = dgvTable1.Columns("NameCircumstance")
         With colDescription
-            .DisplayIndex = 2
+            SetDisplayIndex(colDescription, 2)
             .Width = 427
             .DefaultCellStyle.WrapMode = DataGridViewTriState.True
             .DefaultCellStyle.Font = _defaultDGVFont
         End With
         Dim colIDNUMBER As DataGridViewColumn = dgvTable1.Columns("id_number")
         With colIDNUMBER
-            .DisplayIndex = 0
+            SetDisplayIndex(colIDNUMBER, 0)
             .Width = 38
             .DefaultCellStyle.Font = _defaultDGVFont
             .DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
         End With
         Dim colGuideNumber As DataGridViewColumn = dgvTable1.Columns("guide_number_cd")
         With colGuideNumber
-            .DisplayIndex = 1
+            SetDisplayIndex(colGuideNumber, 1)
             .Width = 38
             .DefaultCellStyle.Font = _defaultDGVFont
             .DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter

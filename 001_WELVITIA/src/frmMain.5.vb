@@ -285,7 +285,7 @@ Partial Public Class frmMain
 
             .Columns("transport_container").Visible = True
             .Columns("transport_container").Width = 348
-            .Columns("transport_container").DisplayIndex = 1
+            SetDisplayIndex(.Columns("transport_container"), 1)
             .Columns("transport_container").DefaultCellStyle.BackColor = Color.LightGray
 
         End With
@@ -321,13 +321,13 @@ Partial Public Class frmMain
                     .Columns("pnhmetric").Width = 67
 
                     ' Display order 2 to 8 follows transport_container at 1.
-                    .Columns("fidmetric").DisplayIndex = 2
-                    .Columns("pdlmetric").DisplayIndex = 3
-                    .Columns("pdmmetric").DisplayIndex = 4
-                    .Columns("pdhmetric").DisplayIndex = 5
-                    .Columns("pnlmetric").DisplayIndex = 6
-                    .Columns("pnmmetric").DisplayIndex = 7
-                    .Columns("pnhmetric").DisplayIndex = 8
+                    SetDisplayIndex(.Columns("fidmetric"), 2)
+                    SetDisplayIndex(.Columns("pdlmetric"), 3)
+                    SetDisplayIndex(.Columns("pdmmetric"), 4)
+                    SetDisplayIndex(.Columns("pdhmetric"), 5)
+                    SetDisplayIndex(.Columns("pnlmetric"), 6)
+                    SetDisplayIndex(.Columns("pnmmetric"), 7)
+                    SetDisplayIndex(.Columns("pnhmetric"), 8)
 
                     .Columns("fidmetric").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
                     .Columns("pdlmetric").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
@@ -380,13 +380,13 @@ Partial Public Class frmMain
                     .Columns("pnmimperial").Width = 67
                     .Columns("pnhimperial").Width = 67
 
-                    .Columns("fidimperial").DisplayIndex = 2
-                    .Columns("pdlimperial").DisplayIndex = 3
-                    .Columns("pdmimperial").DisplayIndex = 4
-                    .Columns("pdhimperial").DisplayIndex = 5
-                    .Columns("pnlimperial").DisplayIndex = 6
-                    .Columns("pnmimperial").DisplayIndex = 7
-                    .Columns("pnhimperial").DisplayIndex = 8
+                    SetDisplayIndex(.Columns("fidimperial"), 2)
+                    SetDisplayIndex(.Columns("pdlimperial"), 3)
+                    SetDisplayIndex(.Columns("pdmimperial"), 4)
+                    SetDisplayIndex(.Columns("pdhimperial"), 5)
+                    SetDisplayIndex(.Columns("pnlimperial"), 6)
+                    SetDisplayIndex(.Columns("pnmimperial"), 7)
+                    SetDisplayIndex(.Columns("pnhimperial"), 8)
 
                     .Columns("fidimperial").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
                     .Columns("pdlimperial").DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter

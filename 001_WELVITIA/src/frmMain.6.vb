@@ -253,7 +253,7 @@ Partial Public Class frmMain
             .Columns("gasDGUN_3").Visible = False
 
             ' Display order is ID number, guide number, then material name.
-            .Columns("guide_number_cd").DisplayIndex = 1
+            SetDisplayIndex(.Columns("guide_number_cd"), 1)
             .Columns("guide_number_cd").Width = 50
             .Columns("guide_number_cd").DefaultCellStyle.Font = _defaultDGVFont
 
@@ -268,14 +268,14 @@ Partial Public Class frmMain
         End With
 
         With Me.dgvWater.Columns("dangerous_good_name_txt")
-            .DisplayIndex = 2
+            SetDisplayIndex(Me.dgvWater.Columns("dangerous_good_name_txt"), 2)
             .Width = 260
             .DefaultCellStyle.WrapMode = DataGridViewTriState.True
             .DefaultCellStyle.Font = _defaultDGVFont
         End With
 
         With Me.dgvWater.Columns("un_number")
-            .DisplayIndex = 0
+            SetDisplayIndex(Me.dgvWater.Columns("un_number"), 0)
             .Width = 50
             .DefaultCellStyle.Font = _defaultDGVFont
         End With

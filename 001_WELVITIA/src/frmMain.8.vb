@@ -227,22 +227,22 @@ Partial Public Class frmMain
         Select Case sortOrder
             Case "blue"
                 dgvCol1 = dgvBlue.Columns("dangerous_good_name_txt")
-                dgvCol1.DisplayIndex = 0
+                SetDisplayIndex(dgvCol1, 0)
                 dgvCol2 = dgvBlue.Columns("guide_number_cd")
-                dgvCol2.DisplayIndex = 2
+                SetDisplayIndex(dgvCol2, 2)
                 dgvCol3 = dgvBlue.Columns("id_number")
-                dgvCol3.DisplayIndex = 4
-                dgvBlue.Columns("polymerization").DisplayIndex = 3
+                SetDisplayIndex(dgvCol3, 4)
+                SetDisplayIndex(dgvBlue.Columns("polymerization"), 3)
                 dv.Sort = "sort_order_num asc"
                 tabSearch.BackColor = Color.LightSteelBlue
             Case "yellow"
                 dgvCol1 = dgvBlue.Columns("dangerous_good_name_txt")
-                dgvCol1.DisplayIndex = 4
+                SetDisplayIndex(dgvCol1, 4)
                 dgvCol2 = dgvBlue.Columns("guide_number_cd")
-                dgvCol2.DisplayIndex = 1
+                SetDisplayIndex(dgvCol2, 1)
                 dgvCol3 = dgvBlue.Columns("id_number")
-                dgvCol3.DisplayIndex = 0
-                dgvBlue.Columns("polymerization").DisplayIndex = 3
+                SetDisplayIndex(dgvCol3, 0)
+                SetDisplayIndex(dgvBlue.Columns("polymerization"), 3)
                 dv.Sort = "un_number asc"
                 tabSearch.BackColor = Color.Yellow
         End Select

@@ -159,6 +159,11 @@ Public Class MainWindow
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible AndAlso Not r.IsNewRow).ToList()
     End Function
 
+    ''' <summary>The names of the grid's visible columns, left to right.</summary>
+    Public Shared Function VisibleColumns(grid As DataGridView) As IEnumerable(Of String)
+        Return grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         RemoveHandler Application.ThreadException, AddressOf Failed
         If Not Form.IsDisposed Then Form.Close()

@@ -7,11 +7,6 @@ Public Class SearchTests
         Return MainWindow.VisibleRows(main.Form.dgvBlue).Select(Function(r) r.Cells(column).Value.ToString).ToArray()
     End Function
 
-    ''' <summary>The grid's visible columns, left to right.</summary>
-    Private Shared Function Shown(main As MainWindow) As IEnumerable(Of String)
-        Return main.Form.dgvBlue.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name)
-    End Function
-
     <Fact>
     Public Sub QuickSearchListsByNameOrIDInBlueOrYellowOrder()
         MainWindow.Run(Sub(main)
@@ -23,10 +18,10 @@ Public Class SearchTests
                            ' The blue list is in name order with the name first; the yellow list in ID order with the ID first.
                            main.Search("")
                            main.Form.tsbtnBlueOrder.PerformClick()
-                           Assert.Equal("dangerous_good_name_txt", Shown(main).First())
+                           Assert.Equal({"dangerous_good_name_txt", "guide_number_cd", "polymerization", "id_number"}, MainWindow.VisibleColumns(main.Form.dgvBlue).Take(4))
                            Assert.Equal({"Acryvine, stabilized", "Arzonite gas"}, Listed(main, "dangerous_good_name_txt").Take(2))
                            main.Form.tsbtnYellowOrder.PerformClick()
-                           Assert.Equal({"id_number", "guide_number_cd", "polymerization", "dangerous_good_name_txt"}, Shown(main).Take(4))
+                           Assert.Equal({"id_number", "guide_number_cd", "polymerization", "dangerous_good_name_txt"}, MainWindow.VisibleColumns(main.Form.dgvBlue).Take(4))
                            Assert.Equal({"", "5101", "5102", "5103"}, Listed(main, "id_number").Take(4))
                            Assert.Empty(main.Dialogs)
                            ' A search that finds nothing says so once typing pauses.
