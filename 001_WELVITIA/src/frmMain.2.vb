@@ -18,6 +18,9 @@ Partial Public Class frmMain
 
     Public Sub New()
         InitializeComponent()
+        ' Mono sizes the toolbar's search box to its text, which starts empty: hold it at the
+        ' designer's width.
+        tstxtSearch.TextBox.MinimumSize = New Size(100, 0)
     End Sub
 
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load

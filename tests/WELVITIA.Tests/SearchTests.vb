@@ -10,6 +10,8 @@ Public Class SearchTests
     <Fact>
     Public Sub QuickSearchListsByNameOrIDInBlueOrYellowOrder()
         MainWindow.Run(Sub(main)
+                           ' The box is as wide as the designer makes it, also where Mono would size it to its empty text.
+                           Assert.Equal(100, main.Form.tstxtSearch.TextBox.Width)
                            main.Search("flux")
                            Assert.Equal({"Fluxol, liquid", "Fluxol, solid"}, Listed(main, "dangerous_good_name_txt"))
                            Assert.Equal("2 result(s)", main.Form.ToolStripStatusLabel1.Text)
