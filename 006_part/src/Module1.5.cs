@@ -7,7 +7,7 @@ internal partial class Module1
     internal static unsafe bool SaveFileAs(MyCOleControl.wCoolFlags* wFlags)
     {
         int num;
-        if ((*(int*)wFlags & 64) != 0) {
+        if ((*(int*)wFlags & 128) != 0) {
             num = 1;
         }
         else {
@@ -944,7 +944,7 @@ internal partial class Module1
 
     internal static unsafe void UnsetPrimaryVerbOverriden(COleControl.VerbFlags* self)
     {
-        *(int*)self &= -3;
+        *(int*)self &= -2;
     }
 
     internal static unsafe void SetPrimaryVerbAllowed(COleControl.VerbFlags* self, [MarshalAs(UnmanagedType.U1)] bool value)
@@ -1079,7 +1079,7 @@ internal partial class Module1
 
     internal static unsafe void UnsetDesignTimeObject(COleControl.VerbFlags* self)
     {
-        *(int*)self &= -65;
+        *(int*)self &= -33;
     }
 
     internal static unsafe void SetDataSourceRowNotCurrent(COleControl.VerbFlags* self, [MarshalAs(UnmanagedType.U1)] bool value)
