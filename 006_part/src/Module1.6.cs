@@ -758,7 +758,7 @@ internal unsafe partial class Module1
                                 *(int*)(d + 2096) = 0;
                                 int total = 0;
                                 DetailLine* line = (DetailLine*)((byte*)detlin + 52);
-                                // Walks from the record after detlin through endlin, inclusive.
+                                // Walks from the record after detlin through lastdetlin, inclusive.
                                 // d+2096 sums the raw heights; total sums each height less the
                                 // origin offset, floored at 0.
                                 while (true)
@@ -773,7 +773,7 @@ internal unsafe partial class Module1
                                         mstop = 0;
                                     }
                                     total = total + mstop;
-                                    if (line == endlin)
+                                    if (line == lastdetlin)
                                     {
                                         break;
                                     }
