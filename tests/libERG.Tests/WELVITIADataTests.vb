@@ -1,7 +1,7 @@
 ''' <summary>
 ''' clsWELVITIAData built as frmMain's Initialize builds it, with "Data Source = " strings, on the
 ''' welvitia.sdf and history.sdf that the build puts in the output folder (the sample data of
-''' 001_WELVITIA/src/Data). Each test works on its own copy of history.sdf.
+''' WELVITIA/Data). Each test works on its own copy of history.sdf.
 ''' </summary>
 Public Class WELVITIADataTests
     Implements IDisposable
