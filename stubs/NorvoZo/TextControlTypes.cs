@@ -27,7 +27,7 @@ namespace NorvoZo
 		ReadOnly = 1
 	}
 
-	// No member is used: frmMain.11 imports the type.
+	// No member is used: frmMain.PlacardText.vb imports the type.
 	public enum SaveFormat
 	{
 	}
