@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 4 and 5: a material opened from the blue list, and a guide page picked by number.
+''' A material opened from the blue list, and a guide page picked by number.
 ''' </summary>
 Public Class GuidePageTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 12: the History tab lists the materials looked up; the grids' menu refreshes or shows all.
+''' The History tab lists the materials looked up; the grids' menu refreshes or shows all.
 ''' </summary>
 Public Class HistoryTests
 

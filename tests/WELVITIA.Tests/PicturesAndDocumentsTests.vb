@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 10 (placards, rail cars and road trailers), 11 (white pages) and 16 (Help menu).
+''' Placards, rail cars and road trailers; the white pages; the Help menu.
 ''' </summary>
 Public Class PicturesAndDocumentsTests
 

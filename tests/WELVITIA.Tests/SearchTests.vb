@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 2, 3 and 17: the toolbar's quick search, the advanced search panel, and Exit.
+''' The toolbar's quick search, the advanced search panel, and Exit.
 ''' </summary>
 Public Class SearchTests
 

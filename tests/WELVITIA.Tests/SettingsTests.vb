@@ -2,7 +2,7 @@ Imports System.Drawing.Printing
 Imports System.Xml
 
 ''' <summary>
-''' Jobs 13, 14 and 15: units and language, each kept in ERGDefaults.xml for the next start;
+''' Units and language, each kept in ERGDefaults.xml for the next start;
 ''' printing the guide page and a white page, with preview.
 ''' </summary>
 Public Class SettingsTests

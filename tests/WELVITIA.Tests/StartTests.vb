@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 1: WELVITIA.exe's main window opens on the sample data.
+''' WELVITIA.exe's main window opens on the sample data.
 ''' </summary>
 Public Class StartTests
 

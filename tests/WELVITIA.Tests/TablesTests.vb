@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 6 to 9: the TIH Table 1, water-reactive Table 2, Table 3 and chemical weapons tabs.
+''' The TIH Table 1, water-reactive Table 2, Table 3 and chemical weapons tabs.
 ''' </summary>
 Public Class TablesTests
 
