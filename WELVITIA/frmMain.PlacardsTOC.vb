@@ -35,19 +35,19 @@ Partial Public Class frmMain
         ' ERGPanel values 1 to 7 select a panel. Any other value leaves the label attached to no
         ' panel, so it is never shown.
         Select Case ERGlabel.ERGPanel
-            Case 1
+            Case clsERGENUM.PlacardPanels.TablePanel1
                 pnlPlacards1.Controls.Add(SearchLabel)
-            Case 2
+            Case clsERGENUM.PlacardPanels.TablePanel2
                 pnlPlacards2.Controls.Add(SearchLabel)
-            Case 3
+            Case clsERGENUM.PlacardPanels.RailPanel1
                 pnlRail.Controls.Add(SearchLabel)
-            Case 4
+            Case clsERGENUM.PlacardPanels.TruckPanel1
                 pnlRoad.Controls.Add(SearchLabel)
-            Case 5
+            Case clsERGENUM.PlacardPanels.RailPanel3
                 pnlRail2.Controls.Add(SearchLabel)
-            Case 6
+            Case clsERGENUM.PlacardPanels.TruckPanel3
                 pnlRoad2.Controls.Add(SearchLabel)
-            Case 7
+            Case clsERGENUM.PlacardPanels.TruckPanel4
                 pnlRoad3.Controls.Add(SearchLabel)
         End Select
         SearchLabel = Nothing
@@ -127,19 +127,19 @@ Partial Public Class frmMain
         tempPicture.Location = New Point(ERGImage.ERGXCoord, ERGImage.ERGYCoord)
         ' Same panel mapping as AddLabel. Other values leave the picture unattached.
         Select Case ERGImage.ERGPanel
-            Case 1
+            Case clsERGENUM.PlacardPanels.TablePanel1
                 pnlPlacards1.Controls.Add(tempPicture)
-            Case 2
+            Case clsERGENUM.PlacardPanels.TablePanel2
                 pnlPlacards2.Controls.Add(tempPicture)
-            Case 3
+            Case clsERGENUM.PlacardPanels.RailPanel1
                 pnlRail.Controls.Add(tempPicture)
-            Case 4
+            Case clsERGENUM.PlacardPanels.TruckPanel1
                 pnlRoad.Controls.Add(tempPicture)
-            Case 5
+            Case clsERGENUM.PlacardPanels.RailPanel3
                 pnlRail2.Controls.Add(tempPicture)
-            Case 6
+            Case clsERGENUM.PlacardPanels.TruckPanel3
                 pnlRoad2.Controls.Add(tempPicture)
-            Case 7
+            Case clsERGENUM.PlacardPanels.TruckPanel4
                 pnlRoad3.Controls.Add(tempPicture)
         End Select
         tempPicture = Nothing

@@ -268,9 +268,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tstxtSearch_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstxtSearch.KeyUp
-        ' Enter (key code 13) is ignored on release. Any other key release, including arrow keys,
+        ' Enter is ignored on release. Any other key release, including arrow keys,
         ' re-runs the basic search.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             Exit Sub
         End If
         If tstxtSearch.Enabled Then

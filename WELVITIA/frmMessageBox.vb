@@ -8,9 +8,9 @@ Public Class frmMessageBox
 
     Private systemBeep As Boolean
     ''' <summary>
-    ''' 4 means no image; 0 to 3 index ilIcons and 5 is the language banner.
+    ''' An eMessageIcon value: None shows no image.
     ''' </summary>
-    Private messageIconID As Integer = 4
+    Private messageIconID As Integer = eMessageIcon.None
     Private selectedLanguage As String = ""
 
     Private mbScroll As Boolean = False
@@ -74,18 +74,18 @@ Public Class frmMessageBox
         Set(ByVal Value As Integer)
             messageIconID = Value
             Select Case messageIconID
-                Case 0
+                Case eMessageIcon.Critical
                     pbIcon.Image = ilIcons.Images.Item(0)
-                Case 1
+                Case eMessageIcon.Question
                     pbIcon.Image = ilIcons.Images.Item(1)
-                Case 2
+                Case eMessageIcon.Exclamation
                     pbIcon.Image = ilIcons.Images.Item(2)
-                Case 3
+                Case eMessageIcon.Information
                     pbIcon.Image = ilIcons.Images.Item(3)
-                Case 4
+                Case eMessageIcon.None
                     pbIcon.Image = Nothing
-                Case 5
-                    ' Case 5 loads a language banner from paths relative to the working directory;
+                Case eMessageIcon.Language
+                    ' The language banner loads from paths relative to the working directory;
                     ' a missing file makes FromFile throw, and any other language code keeps the
                     ' previous image.
                     Select Case selectedLanguage
@@ -119,7 +119,7 @@ Public Class frmMessageBox
                 lblMessage.Width = Me.Width - (pbIcon.Left + pbIcon.Width + 30)
                 ' The banner stays at the top; other icons are centred on the label, e.g. top 8,
                 ' height 48, icon 32 gives 16.
-                If Value = 5 Then
+                If Value = eMessageIcon.Language Then
                     pbIcon.Top = 8
                 Else
                     pbIcon.Top = CInt(lblMessage.Top + ((lblMessage.Height - pbIcon.Height) / 2))
@@ -178,7 +178,7 @@ Public Class frmMessageBox
             txtMessage.Text = Value
             ' The icon's visibility follows the current icon ID, so this only shows the icon if
             ' mbMessageIcon was set first.
-            If Me.mbMessageIcon = 4 Then
+            If Me.mbMessageIcon = eMessageIcon.None Then
                 pbIcon.Visible = False
             Else
                 pbIcon.Visible = True
