@@ -28,38 +28,32 @@ namespace NorvoZo
 		{
 			// The returned window pointer is passed through unchecked, so callers must test it for
 			// null themselves.
-			HWND* ptr = Module1.CreateControl(hWndParent, uiId, lprWnd, lpExParams);
-			return ptr;
+			return Module1.CreateControl(hWndParent, uiId, lprWnd, lpExParams);
 		}
 
 		public static int FreeAllLibraries()
 		{
-			int num = Module1.FreeAllLibraries();
-			return num;
+			return Module1.FreeAllLibraries();
 		}
 
 		public static int GetErrorCode()
 		{
-			int num = Module1.GetErrorCode();
-			return num;
+			return Module1.GetErrorCode();
 		}
 
 		public static int GetVersion()
 		{
-			int num = Module1.GetVersion();
-			return num;
+			return Module1.GetVersion();
 		}
 
 		public static unsafe void* GetImportFilters()
 		{
-			void* ptr = Module1.GetImportFilters();
-			return ptr;
+			return Module1.GetImportFilters();
 		}
 
 		public static unsafe void* GetExportFilters()
 		{
-			void* ptr = Module1.GetExportFilters();
-			return ptr;
+			return Module1.GetExportFilters();
 		}
 	}
 }

@@ -1545,8 +1545,8 @@ Partial Public Class frmMain
 
         ' cmbUNTable3 is cleared above, but Table3UN is only appended to here.
         For iUN As Integer = 0 To Table3distinctUN.Rows.Count - 1
-            Table3UN.Add(Table3distinctUN.Rows(iUN)("un_number".ToString))
-            cmbUNTable3.Items.Add(Table3distinctUN.Rows(iUN)("un_number".ToString))
+            Table3UN.Add(Table3distinctUN.Rows(iUN)("un_number"))
+            cmbUNTable3.Items.Add(Table3distinctUN.Rows(iUN)("un_number"))
         Next
 
         dvTable3.Table.DefaultView.Sort = ""

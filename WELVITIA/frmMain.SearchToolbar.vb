@@ -340,8 +340,7 @@ Partial Public Class frmMain
                 lstGuidePages.Tag = "noaction"
                 lstGuidePages.ClearSelected()
                 lstGuidePages.Tag = ""
-                Dim idx As Integer = 0
-                lstGuidePages.SelectedIndex = idx
+                lstGuidePages.SelectedIndex = 0
                 rtbGuidePage.Enabled = True
                 rtbGuidePage.Focus()
             Else

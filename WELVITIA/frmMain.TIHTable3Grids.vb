@@ -174,7 +174,7 @@ Partial Public Class frmMain
             x1 = e.CellBounds.X
             y1 = e.CellBounds.Y
             ' Trimming with an empty character array removes trailing white space.
-            strCirc = DirectCast(e.Value.ToString(), String).TrimEnd(New Char() {})
+            strCirc = e.Value.ToString().TrimEnd(New Char() {})
             If strCirc <> "" Then
                 ' Only the first <b>...</b> pair is honoured; later tags are stripped and their
                 ' text drawn in whichever font is current. With no <b> in the text, ibold is -1
@@ -655,7 +655,7 @@ Partial Public Class frmMain
 
             ' The material name comes from the first filtered row, so every listed UN number must
             ' match at least one row in dvTable3.
-            Me.UcTIH3.rtbMaterial.Text = Me.dvTable3(0)("dangerous_good_name_txt".ToString())
+            Me.UcTIH3.rtbMaterial.Text = Me.dvTable3(0)("dangerous_good_name_txt")
         End If
         ' Reformatting runs on every selection, so the visible unit columns always follow the
         ' current appUnits.

@@ -143,7 +143,7 @@ Public Class clsHistory
 
         Catch ex As Exception
 
-            returnValue = CInt(-9999)
+            returnValue = -9999
 
             Select Case Language
 

@@ -184,21 +184,21 @@ Public Class clsWater
             For Each currentWater In waterArray
                 gasArrayPosition = 6 'Skip the 6 first column of the array, they are filled during row initialisation
                 Dr = t.NewRow
-                Dr.Item("dangerous_good_name_txt") = CStr(currentWater.Name.ToString)
-                Dr.Item("dangerous_good_name_txt_no_accent") = CStr(currentWater.NameNoAccent.ToString)
-                Dr.Item("un_number") = CStr(currentWater.UN.ToString)
+                Dr.Item("dangerous_good_name_txt") = currentWater.Name.ToString
+                Dr.Item("dangerous_good_name_txt_no_accent") = currentWater.NameNoAccent.ToString
+                Dr.Item("un_number") = currentWater.UN.ToString
                 ' The column is a string, so this stores "True" or "False", not the "1" or "0"
                 ' that was read.
                 Dr.Item("polymerization_ind") = currentWater.Polymerization
-                Dr.Item("guide_number_cd") = CStr(currentWater.GuideNumber.ToString)
-                Dr.Item("dangerous_good_id") = CStr(currentWater.DangerID.ToString)
+                Dr.Item("guide_number_cd") = currentWater.GuideNumber.ToString
+                Dr.Item("dangerous_good_id") = currentWater.DangerID.ToString
                 ' Each gas moves the start by 4. For example, gas 1 fills columns 6 to 9, gas 2
                 ' fills 10 to 13, and gas 3 fills 14 to 17. That gives room for three gases.
                 For Each gasDanger In currentWater.Gas
-                    Dr.Item(gasArrayPosition) = CStr(gasDanger.Name.ToString)
-                    Dr.Item(gasArrayPosition + 1) = CStr(gasDanger.GuideNumber.ToString)
-                    Dr.Item(gasArrayPosition + 2) = CStr(gasDanger.DangerID.ToString)
-                    Dr.Item(gasArrayPosition + 3) = CStr(gasDanger.UN.ToString)
+                    Dr.Item(gasArrayPosition) = gasDanger.Name.ToString
+                    Dr.Item(gasArrayPosition + 1) = gasDanger.GuideNumber.ToString
+                    Dr.Item(gasArrayPosition + 2) = gasDanger.DangerID.ToString
+                    Dr.Item(gasArrayPosition + 3) = gasDanger.UN.ToString
                     gasArrayPosition = gasArrayPosition + 4
                 Next
                 t.Rows.Add(Dr)
