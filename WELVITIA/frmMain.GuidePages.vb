@@ -99,15 +99,15 @@ Partial Public Class frmMain
             If newGuidePage.Material.Water Then
                 If newGuidePage.Material.Spilled Then
                     Dim gasMaterial As clsDangerousGood
-                    Dim msg As String
+                    Dim waterKey As String
                     Dim message As String = ""
                     Dim gases As String = ""
                     Dim frm As frmMessageBox = Nothing
 
                     ' The gases a spilled material produces are looked up in GasArray under a key
                     ' built from its UN number, guide number and name.
-                    msg = GenWaterKey(newGuidePage.Material.UN, newGuidePage.Material.GuideNumber, newGuidePage.Material.Name)
-                    newGuidePage.Material.Gas = CType(WELVITIAData.GasArray(msg), clsDangerousGood).Gas
+                    waterKey = GenWaterKey(newGuidePage.Material.UN, newGuidePage.Material.GuideNumber, newGuidePage.Material.Name)
+                    newGuidePage.Material.Gas = CType(WELVITIAData.GasArray(waterKey), clsDangerousGood).Gas
 
                     Select Case selectedLanguage
                         Case "ENG"
@@ -164,7 +164,7 @@ Partial Public Class frmMain
                     rtbGuidePage.Top = UcGuidePageTitle1.Top + UcGuidePageTitle1.Height + 5
                     rtbGuidePage.Height = tabGuidePage.Height - UcTIH1.Height - UcGuidePageTitle1.Height - 101
                     gasMaterial = Nothing
-                    msg = Nothing
+                    waterKey = Nothing
 
                 End If
             End If

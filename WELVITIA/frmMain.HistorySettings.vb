@@ -74,7 +74,7 @@ Partial Public Class frmMain
 
         Dim dgTempParent As clsDangerousGood
         Dim dgTemp As clsDangerousGood
-        Dim tnCN_temp As TreeNode
+        Dim tvnGasNode As TreeNode
 
         Select Case selectedLanguage
             Case "ENG"
@@ -129,10 +129,10 @@ Partial Public Class frmMain
                 ' TIH icon.
                 For Each dgTemp In dgTempParent.Gas
 
-                    tnCN_temp = tvnChildNode.Nodes.Add(dgTemp.ToString("history", selectedLanguage))
-                    tnCN_temp.ImageIndex = ImageList1.Images.IndexOfKey("tih.gif")
-                    tnCN_temp.SelectedImageIndex = ImageList1.Images.IndexOfKey("tih.gif")
-                    tnCN_temp.Tag = dgTemp
+                    tvnGasNode = tvnChildNode.Nodes.Add(dgTemp.ToString("history", selectedLanguage))
+                    tvnGasNode.ImageIndex = ImageList1.Images.IndexOfKey("tih.gif")
+                    tvnGasNode.SelectedImageIndex = ImageList1.Images.IndexOfKey("tih.gif")
+                    tvnGasNode.Tag = dgTemp
 
                 Next
 
@@ -158,7 +158,7 @@ Partial Public Class frmMain
         gasArray = Nothing
         dgTempParent = Nothing
         dgTemp = Nothing
-        tnCN_temp = Nothing
+        tvnGasNode = Nothing
     End Sub
 
     Private Sub WriteHistory(ByVal DangerousGood As clsDangerousGood)

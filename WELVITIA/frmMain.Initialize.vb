@@ -56,7 +56,6 @@ Partial Public Class frmMain
         Dim imgPadding As Integer = 6
         Dim dbPath As String = ""
         Dim dbHistoryPath As String = ""
-        Dim iRow As Integer
 
         Try
             ' The history database is copied only when the per-user file is absent, so saved
@@ -1419,9 +1418,9 @@ Partial Public Class frmMain
         ' The image columns are added after DataSource is set, so they follow the columns the
         ' binding generates. Their DataPropertyName values must match columns in the material
         ' table.
-        iRow = dgvBlue.Columns.Add(tihColumn)
-        iRow = dgvBlue.Columns.Add(WaterColumn)
-        iRow = dgvBlue.Columns.Add(ChemicalColumn)
+        dgvBlue.Columns.Add(tihColumn)
+        dgvBlue.Columns.Add(WaterColumn)
+        dgvBlue.Columns.Add(ChemicalColumn)
 
 
         '   Set the cell style for the search results 

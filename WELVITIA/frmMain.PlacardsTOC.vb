@@ -7,10 +7,10 @@ Partial Public Class frmMain
 
 #Region "Adding ERG Objects"
     Private Sub AddLabel(ByVal ERGlabel As clsERGLabel)
-        Dim SearchLabel As New Label
+        Dim placardLabel As New Label
         Dim TextStyle As FontStyle = New FontStyle
 
-        AddHandler SearchLabel.MouseHover, AddressOf ERGText_Hover
+        AddHandler placardLabel.MouseHover, AddressOf ERGText_Hover
 
         ' Underline is applied only together with bold. An underlined label that is not bold is
         ' drawn regular.
@@ -23,7 +23,7 @@ Partial Public Class frmMain
             TextStyle = FontStyle.Regular
         End If
 
-        With SearchLabel
+        With placardLabel
             .Size = ERGlabel.ERGSize
             .Font = (New Font("Arial", ERGlabel.ERGFontSize, TextStyle))
             .Location = New Point(ERGlabel.ERGXCoord, ERGlabel.ERGYCoord)
@@ -36,21 +36,21 @@ Partial Public Class frmMain
         ' panel, so it is never shown.
         Select Case ERGlabel.ERGPanel
             Case clsERGENUM.PlacardPanels.TablePanel1
-                pnlPlacards1.Controls.Add(SearchLabel)
+                pnlPlacards1.Controls.Add(placardLabel)
             Case clsERGENUM.PlacardPanels.TablePanel2
-                pnlPlacards2.Controls.Add(SearchLabel)
+                pnlPlacards2.Controls.Add(placardLabel)
             Case clsERGENUM.PlacardPanels.RailPanel1
-                pnlRail.Controls.Add(SearchLabel)
+                pnlRail.Controls.Add(placardLabel)
             Case clsERGENUM.PlacardPanels.TruckPanel1
-                pnlRoad.Controls.Add(SearchLabel)
+                pnlRoad.Controls.Add(placardLabel)
             Case clsERGENUM.PlacardPanels.RailPanel3
-                pnlRail2.Controls.Add(SearchLabel)
+                pnlRail2.Controls.Add(placardLabel)
             Case clsERGENUM.PlacardPanels.TruckPanel3
-                pnlRoad2.Controls.Add(SearchLabel)
+                pnlRoad2.Controls.Add(placardLabel)
             Case clsERGENUM.PlacardPanels.TruckPanel4
-                pnlRoad3.Controls.Add(SearchLabel)
+                pnlRoad3.Controls.Add(placardLabel)
         End Select
-        SearchLabel = Nothing
+        placardLabel = Nothing
         TextStyle = FontStyle.Regular
     End Sub
 
@@ -544,13 +544,13 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub UcTIH1_ProductSelected(ByVal m_waterGas As libERG.clsDangerousGood) Handles UcTIH1.ProductSelected
+    Private Sub UcTIH1_ProductSelected(ByVal waterGas As libERG.clsDangerousGood) Handles UcTIH1.ProductSelected
         ' The current good is pushed before createGuidePage shows the selected product, so
         ' ParentSelected can restore it.
         WaterStack.Push(UcTIH1.DangerousGood)
 
         UcTIH1.ShowParent = True
-        createGuidePage(m_waterGas)
+        createGuidePage(waterGas)
 
     End Sub
 

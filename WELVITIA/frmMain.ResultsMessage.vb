@@ -14,21 +14,20 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub CheckResultsMessage()
 
-        ' Despite its name, this becomes True when the active tab's list is empty, meaning a
-        ' message is due.
-        Dim hasResults As Boolean = False
+        ' True when the active tab's list is empty, meaning a message is due.
+        Dim noResults As Boolean = False
         Dim messageText As String = ""
         Dim messageCaption As String = ""
         Dim criteria As String = ""
         ' Passed to ShowPopUp as popScroll. It is True only when the criteria come from
         ' txtSearchCriteria, which gives a taller popup with a scroll bar.
-        Dim showSemicolon As Boolean = False
+        Dim scrollPopup As Boolean = False
 
         ' The toolbar box wins whenever it holds any text. The text in txtSearchCriteria is used
         ' only when the toolbar box is empty.
         If tstxtSearch.Text = "" Then
             criteria = txtSearchCriteria.Text
-            showSemicolon = True
+            scrollPopup = True
         Else
             criteria = tstxtSearch.Text
         End If
@@ -53,7 +52,7 @@ Partial Public Class frmMain
                             messageText = criteria & " no ha producido resultados." & Environment.NewLine & "Verifique sus criterios."
                     End Select
 
-                    hasResults = True
+                    noResults = True
                 End If
 
             Case "guidepage"
@@ -61,7 +60,7 @@ Partial Public Class frmMain
                 ' has no items.
                 If UcTIH1.Visible = False Then
                     If lstGuidePages.Items.Count > 0 Then Exit Select
-                    hasResults = True
+                    noResults = True
 
                     Select Case selectedLanguage
                         Case "ENG"
@@ -80,7 +79,7 @@ Partial Public Class frmMain
                 ' The same pattern repeats for water, chemical and table3. An empty tab grid
                 ' always asks for a message, and dgvBlue decides which text is used.
                 If dgvTable1.RowCount = 0 Then
-                    hasResults = True
+                    noResults = True
 
                     ' If dgvBlue is also empty, nothing matched at all and the generic text is
                     ' used. Otherwise the search found materials, but none of them appear in this
@@ -125,7 +124,7 @@ Partial Public Class frmMain
 
             Case "water"
                 If dgvWater.RowCount = 0 Then
-                    hasResults = True
+                    noResults = True
 
                     If dgvBlue.RowCount = 0 Then
                         Select Case selectedLanguage
@@ -162,7 +161,7 @@ Partial Public Class frmMain
 
             Case "chemical"
                 If dgvChemical.RowCount = 0 Then
-                    hasResults = True
+                    noResults = True
 
                     If dgvBlue.RowCount = 0 Then
                         Select Case selectedLanguage
@@ -199,7 +198,7 @@ Partial Public Class frmMain
 
             Case "table3"
                 If dgvTable3.RowCount = 0 Then
-                    hasResults = True
+                    noResults = True
 
                     If dgvBlue.RowCount = 0 Then
                         Select Case selectedLanguage
@@ -237,10 +236,10 @@ Partial Public Class frmMain
         End Select
 
         ' Show the results message:
-        If hasResults And (tstxtSearch.Text <> "" Or txtSearchCriteria.Text <> "") Then
+        If noResults And (tstxtSearch.Text <> "" Or txtSearchCriteria.Text <> "") Then
             ' This line is reached only when a search box holds text. An empty search never raises
             ' the popup, even if the grid is empty.
-            ShowPopUp(messageText, messageCaption, "OK", showSemicolon)
+            ShowPopUp(messageText, messageCaption, "OK", scrollPopup)
             ' Set the focus to the search results tab:
             TabControl1.SelectedTab = TabControl1.TabPages.Item("tabSearch")
             ' If advanced search mode is on but its panel is hidden, the panel is shown again so
@@ -248,7 +247,7 @@ Partial Public Class frmMain
             If pnlSearch.Visible = False And AdvSearchMode Then AdvSearchShow(True)
         End If
 
-        hasResults = Nothing
+        noResults = Nothing
         messageText = Nothing
         messageCaption = Nothing
 

@@ -215,9 +215,9 @@ Partial Public Class frmMain
     Private Sub dgvBlue_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgvBlue.CellMouseDoubleClick
         Dim objDangerousGood As New clsDangerousGood
         Dim strMsg As String = ""
-        Dim strMBMessage As frmMessageBox
-        Dim strmsgbox As String = ""
-        Dim strmsgboxAns As String = ""
+        Dim polymerizationBox As frmMessageBox
+        Dim strCaption As String = ""
+        Dim strAcceptText As String = ""
         ' Check for valid row.
         If e.RowIndex >= 0 Then
 
@@ -238,20 +238,20 @@ Partial Public Class frmMain
             If objDangerousGood.Polymerization Then
                 Select Case selectedLanguage
                     Case "ENG"
-                        strmsgbox = "Explosive Polymerization Hazard"
+                        strCaption = "Explosive Polymerization Hazard"
                         strMsg = "WARNING: This material is prone to explosive polymerization."
-                        strmsgboxAns = "OK"
+                        strAcceptText = "OK"
                     Case "FRA"
-                        strmsgbox = "Risque de polymérisation explosive"
+                        strCaption = "Risque de polymérisation explosive"
                         strMsg = "ATTENTION: Ce produit peut se polymériser explosivement."
-                        strmsgboxAns = "OK"
+                        strAcceptText = "OK"
                     Case "SPA"
-                        strmsgbox = "Riesgo de polimerización explosiva"
+                        strCaption = "Riesgo de polimerización explosiva"
                         strMsg = "ADVERTENCIA: Este material tiende a presentar riesgo de polimerización explosiva."
-                        strmsgboxAns = "OK"
+                        strAcceptText = "OK"
                 End Select
-                strMBMessage = New frmMessageBox(strMsg, strmsgbox, strmsgboxAns, DialogResult.OK, "", DialogResult.Cancel, 300, 120, True, "ENG", False)
-                strMBMessage.ShowDialog()
+                polymerizationBox = New frmMessageBox(strMsg, strCaption, strAcceptText, DialogResult.OK, "", DialogResult.Cancel, 300, 120, True, "ENG", False)
+                polymerizationBox.ShowDialog()
             End If
 
             Select Case selectedLanguage
@@ -317,9 +317,9 @@ Partial Public Class frmMain
         End If
         strMsg = Nothing
         objDangerousGood = Nothing
-        strMBMessage = Nothing
-        strmsgbox = Nothing
-        strmsgboxAns = Nothing
+        polymerizationBox = Nothing
+        strCaption = Nothing
+        strAcceptText = Nothing
     End Sub
 
     Private Sub dgvBlue_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgvBlue.CellMouseDown

@@ -526,16 +526,16 @@ Partial Public Class frmMain
                     ' One to three characters are always searched as a name, even when numeric, so
                     ' a partial ID number does not trigger an exact ID match.
                     Case 1, 2, 3
-                        Dim tmpUNSearch As String = EscapeSQL(tstxtSearch.Text)
+                        Dim escapedName As String = EscapeSQL(tstxtSearch.Text)
                         ' If escaping leaves nothing (the text was only "*" or "¢" characters),
                         ' the previous filters stay in place.
-                        If tmpUNSearch <> "" Then
-                            dvMaterial.RowFilter = "dangerous_good_name_txt_no_accent like '%" + tmpUNSearch + "%'"
-                            dvTIH.RowFilter = "dangerous_good_name_txt_no_accent like '%" + tmpUNSearch + "%'"
-                            dvWater.RowFilter = "dangerous_good_name_txt_no_accent like '%" + tmpUNSearch + "%'"
-                            dvChemical.RowFilter = "dangerous_good_name_txt_no_accent like '%" + tmpUNSearch + "%'"
+                        If escapedName <> "" Then
+                            dvMaterial.RowFilter = "dangerous_good_name_txt_no_accent like '%" + escapedName + "%'"
+                            dvTIH.RowFilter = "dangerous_good_name_txt_no_accent like '%" + escapedName + "%'"
+                            dvWater.RowFilter = "dangerous_good_name_txt_no_accent like '%" + escapedName + "%'"
+                            dvChemical.RowFilter = "dangerous_good_name_txt_no_accent like '%" + escapedName + "%'"
                         End If
-                        tmpUNSearch = Nothing
+                        escapedName = Nothing
 
                     Case Is >= 4
                         ' Check if UN

@@ -103,8 +103,8 @@ Partial Public Class frmMain
     ''' <remarks></remarks>
     Private Sub dgvTIH_CellPainting(sender As Object, e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles dgvTable1.CellPainting
         Dim strCirc As String = ""
-        Dim df1 As Font
-        Dim df, df2 As Font
+        Dim regularFont As Font
+        Dim letterFont, boldFont As Font
         Dim x1, y1 As Integer, size1 As SizeF
         Dim ibold, iunbold As Integer
         Dim strLetter As String = ""
@@ -168,9 +168,9 @@ Partial Public Class frmMain
         ' letters are always drawn in black, even when the row is selected.
         If dgvTable1.Columns(e.ColumnIndex).Name = "NameCircumstance" Then
             e.PaintBackground(e.ClipBounds, True)
-            df1 = dgvTable1.Rows(e.RowIndex).Cells(e.ColumnIndex).InheritedStyle.Font
-            df = df1
-            df2 = New Font(df1, FontStyle.Bold)
+            regularFont = dgvTable1.Rows(e.RowIndex).Cells(e.ColumnIndex).InheritedStyle.Font
+            letterFont = regularFont
+            boldFont = New Font(regularFont, FontStyle.Bold)
             x1 = e.CellBounds.X
             y1 = e.CellBounds.Y
             ' Trimming with an empty character array removes trailing white space.
@@ -193,14 +193,14 @@ Partial Public Class frmMain
                     strLetter = Mid(strCirc, i, 1)
 
                     If i = ibold Then
-                        df = df2
+                        letterFont = boldFont
                     End If
                     If i = iunbold Then
-                        df = df1
+                        letterFont = regularFont
                     End If
 
-                    e.Graphics.DrawString(strLetter, df, Brushes.Black, x1, y1)
-                    size1 = TextRenderer.MeasureText(strLetter, df)
+                    e.Graphics.DrawString(strLetter, letterFont, Brushes.Black, x1, y1)
+                    size1 = TextRenderer.MeasureText(strLetter, letterFont)
                     ' Each one-character MeasureText result includes padding. Taking 7 pixels off
                     ' each step keeps the letters from drawing widely spaced.
                     x1 = CInt(x1 + size1.Width - 7)
@@ -221,10 +221,10 @@ Partial Public Class frmMain
         ' Each branch above must therefore paint the background and content itself.
         e.Handled = True
 
-        df1 = Nothing
+        regularFont = Nothing
         strCirc = Nothing
-        df2 = Nothing
-        df = Nothing
+        boldFont = Nothing
+        letterFont = Nothing
         x1 = 0
         y1 = 0
         size1 = Nothing
@@ -641,17 +641,17 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmbUNTable3_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbUNTable3.SelectedIndexChanged
-        Dim unselected
+        Dim selectedUN
 
-        unselected = CStr(cmbUNTable3.SelectedItem)
+        selectedUN = CStr(cmbUNTable3.SelectedItem)
         dgvTable3.Visible = True
 
         ' With no usable selection, the filter stays as it was, but the grid is still shown and
         ' reformatted.
-        If unselected <> "" Then
+        If selectedUN <> "" Then
             ' The UN number is appended without quotes, so combo items must be plain digits for
             ' the filter expression to parse.
-            dvTable3.RowFilter = "un_number=" & unselected
+            dvTable3.RowFilter = "un_number=" & selectedUN
 
             ' The material name comes from the first filtered row, so every listed UN number must
             ' match at least one row in dvTable3.
