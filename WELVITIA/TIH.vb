@@ -15,7 +15,7 @@ Public Class TIH
     ''' <summary>
     ''' Raised when a gas in the list is double-clicked.
     ''' </summary>
-    Public Event ProductSelected(ByVal m_waterGas As libERG.clsDangerousGood)
+    Public Event ProductSelected(ByVal waterGas As libERG.clsDangerousGood)
     Public Event ParentSelected()
     Private m_dangerGood As libERG.clsDangerousGood
     Private m_changeUnit As String
@@ -312,10 +312,10 @@ Public Class TIH
                 ' ShowWater was set to. Each entry keeps its clsDangerousGood next to the
                 ' displayed name.
                 If IsNothing(m_dangerGood) = False AndAlso m_dangerGood.Gas.Count > 0 Then
-                    For Each Dchem As libERG.clsDangerousGood In m_dangerGood.Gas
+                    For Each waterGas As libERG.clsDangerousGood In m_dangerGood.Gas
                         tempListDG = New ListDG()
-                        tempListDG.DangerousGoodName = Dchem.Name.ToString()
-                        tempListDG.DangerousGood = Dchem
+                        tempListDG.DangerousGoodName = waterGas.Name.ToString()
+                        tempListDG.DangerousGood = waterGas
                         lstProducts.Items.Add(tempListDG)
                     Next
                     lblProducts.Visible = True
@@ -359,15 +359,15 @@ Public Class TIH
     ''' The value boxes sit at y=114. A height of 113 cuts off that row and leaves only the
     ''' headings. 157 is the full designer height.
     ''' </summary>
-    Private Sub DataVisible(ByVal m_dataVisible As Boolean)
-        txtID.Visible = m_dataVisible
-        txtLargeIsolate.Visible = m_dataVisible
-        txtLargeProtectDay.Visible = m_dataVisible
-        txtLargeProtectNight.Visible = m_dataVisible
-        txtSmallIsolate.Visible = m_dataVisible
-        txtSmallProtectDay.Visible = m_dataVisible
-        txtSmallProtectNight.Visible = m_dataVisible
-        If m_dataVisible = True Then
+    Private Sub DataVisible(ByVal showData As Boolean)
+        txtID.Visible = showData
+        txtLargeIsolate.Visible = showData
+        txtLargeProtectDay.Visible = showData
+        txtLargeProtectNight.Visible = showData
+        txtSmallIsolate.Visible = showData
+        txtSmallProtectDay.Visible = showData
+        txtSmallProtectNight.Visible = showData
+        If showData = True Then
             Me.Height = 157
         Else
             Me.Height = 113

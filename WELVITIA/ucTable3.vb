@@ -66,7 +66,7 @@ Public Class ucTable3
     Event ShowIZone()
     Event ShowBLEVE()
     Event ShowZone()
-    Event ProductSelected(ByVal m_waterGas As libERG.clsDangerousGood)
+    Event ProductSelected(ByVal waterGas As libERG.clsDangerousGood)
     Event ParentSelected()
 #End Region
 
@@ -216,11 +216,11 @@ Public Class ucTable3
                 End Select
 
                 If m_dangerGood.Gas.Count > 0 Then
-                    For Each cyl As clsDangerousGood In m_dangerGood.Gas
+                    For Each waterGas As clsDangerousGood In m_dangerGood.Gas
 
                         tempListDG = New ListDG
-                        tempListDG.DangerousGoodName = cyl.Name.ToString
-                        tempListDG.DangerousGood = cyl
+                        tempListDG.DangerousGoodName = waterGas.Name.ToString
+                        tempListDG.DangerousGood = waterGas
 
                     Next
 
@@ -251,8 +251,8 @@ Public Class ucTable3
     ''' <summary>
     ''' The two heights switch between the full header and the shorter one.
     ''' </summary>
-    Private Sub DataVisible(ByVal m_dataVisible As Boolean)
-        If m_dataVisible Then
+    Private Sub DataVisible(ByVal showData As Boolean)
+        If showData Then
             Me.Height = 157
         Else
             Me.Height = 113

@@ -164,12 +164,12 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 	''' connection stays open afterwards.
 	''' </summary>
 	Public Overrides Function GetDataSet(ByVal m_sqlstring As String, ByVal m_tablename As String) As System.Data.DataSet
-		Dim rtnArray As New System.Data.DataSet
+		Dim rtnDataSet As New System.Data.DataSet
 		Try
 			SQLCE_DataAdapter = New System.Data.SqlServerCe.SqlCeDataAdapter
 			SQLCE_DataAdapter.SelectCommand = New System.Data.SqlServerCe.SqlCeCommand(m_sqlstring, SQLCEConn)
-			SQLCE_DataAdapter.Fill(rtnArray, m_tablename)
-			Return rtnArray
+			SQLCE_DataAdapter.Fill(rtnDataSet, m_tablename)
+			Return rtnDataSet
 		Catch ex As Exception
 			Select Case Language
 				Case "ENG"
@@ -184,12 +184,12 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 		End Try
 	End Function
 	Public Overrides Function GetDataTable(ByVal m_sqlstring As String) As System.Data.DataTable
-		Dim rtnArray As New System.Data.DataTable
+		Dim rtnTable As New System.Data.DataTable
 		Try
 			SQLCE_DataAdapter = New System.Data.SqlServerCe.SqlCeDataAdapter
 			SQLCE_DataAdapter.SelectCommand = New System.Data.SqlServerCe.SqlCeCommand(m_sqlstring, SQLCEConn)
-			SQLCE_DataAdapter.Fill(rtnArray)
-			Return rtnArray
+			SQLCE_DataAdapter.Fill(rtnTable)
+			Return rtnTable
 		Catch ex As Exception
 			Select Case Language
 				Case "ENG"
@@ -204,15 +204,15 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 		End Try
 	End Function
 	Public Overrides Function GetOneField(ByVal m_sqlstring As String) As String
-		Dim rtnArray As New System.Data.DataTable
+		Dim rtnTable As New System.Data.DataTable
 		Try
 			SQLCE_DataAdapter = New System.Data.SqlServerCe.SqlCeDataAdapter
 			SQLCE_DataAdapter.SelectCommand = New System.Data.SqlServerCe.SqlCeCommand(m_sqlstring, SQLCEConn)
-			SQLCE_DataAdapter.Fill(rtnArray)
+			SQLCE_DataAdapter.Fill(rtnTable)
 			' A result with no rows makes Rows(0) throw, which is reported as -30090. A
 			' database null returns the literal text "error".
-			If Not rtnArray.Rows(0).Item(0) Is DBNull.Value Then
-				Return rtnArray.Rows(0).Item(0).ToString
+			If Not rtnTable.Rows(0).Item(0) Is DBNull.Value Then
+				Return rtnTable.Rows(0).Item(0).ToString
 			Else
 				Return "error"
 			End If

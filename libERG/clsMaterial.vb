@@ -26,7 +26,7 @@ Public Class clsMaterial
                 Dim MaterialSQL As String = My.Settings.MaterialSQL.ToString
 
                 Dim MaterialIDColumn As New DataColumn
-                Dim MaterialNameColumn As New DataColumn
+                Dim PolymerizationColumn As New DataColumn
                 Dim MaterialRow As DataRow
 
                 Try
@@ -48,13 +48,13 @@ Public Class clsMaterial
                     MaterialDataTable.Columns.Add(MaterialIDColumn)
 
                     'add a polymerization flag column
-                    MaterialNameColumn.ColumnName = "polymerization"
-                    MaterialNameColumn.DataType = System.Type.GetType("System.String")
-                    MaterialNameColumn.AllowDBNull = True
+                    PolymerizationColumn.ColumnName = "polymerization"
+                    PolymerizationColumn.DataType = System.Type.GetType("System.String")
+                    PolymerizationColumn.AllowDBNull = True
                     ' Gives 'P' when polymerization_ind is 1, otherwise an empty string.
-                    MaterialNameColumn.Expression = "iif(polymerization_ind=1,'P','')"
+                    PolymerizationColumn.Expression = "iif(polymerization_ind=1,'P','')"
 
-                    MaterialDataTable.Columns.Add(MaterialNameColumn)
+                    MaterialDataTable.Columns.Add(PolymerizationColumn)
 
 
                     MaterialDataView = New DataView(MaterialDataTable)
@@ -95,7 +95,7 @@ Public Class clsMaterial
 
                 MaterialSQL = Nothing
                 MaterialIDColumn = Nothing
-                MaterialNameColumn = Nothing
+                PolymerizationColumn = Nothing
                 MaterialRow = Nothing
 
 

@@ -20,12 +20,12 @@ Public Class clsTIH
                 Dim TIHSQL As String = My.Settings.TIHSQL.ToString
 
                 Dim TIHNameColumn As DataColumn
-                Dim TIHInfoColumn As DataColumn
-                Dim TIHCombinedColumn As DataColumn
+                Dim LIImperialUnitColumn As DataColumn
+                Dim SIImperialUnitColumn As DataColumn
 
                 TIHNameColumn = New DataColumn
-                TIHCombinedColumn = New DataColumn
-                TIHInfoColumn = New DataColumn
+                SIImperialUnitColumn = New DataColumn
+                LIImperialUnitColumn = New DataColumn
                 Try
 
                     ' The language is concatenated into the SQL, and only the three accepted codes
@@ -46,20 +46,20 @@ Public Class clsTIH
 
                     TIHDataTable.Columns.Add(TIHNameColumn)
 
-                    TIHCombinedColumn.DataType = GetType(String)
+                    SIImperialUnitColumn.DataType = GetType(String)
                     ' Joins the distance and its unit, shortening 'feet' to 'ft', e.g. 500 with
                     ' feet gives "500 ft". Any other unit is kept as written after a space.
-                    TIHCombinedColumn.Expression = "iif(siimperialunit='feet',siimperial + ' ft',siimperial + ' ' + siimperialunit)"
-                    TIHCombinedColumn.ColumnName = "SIIMPERIALU"
+                    SIImperialUnitColumn.Expression = "iif(siimperialunit='feet',siimperial + ' ft',siimperial + ' ' + siimperialunit)"
+                    SIImperialUnitColumn.ColumnName = "SIIMPERIALU"
 
-                    TIHDataTable.Columns.Add(TIHCombinedColumn)
+                    TIHDataTable.Columns.Add(SIImperialUnitColumn)
 
-                    TIHInfoColumn.DataType = GetType(String)
+                    LIImperialUnitColumn.DataType = GetType(String)
                     ' Uses the same rule as SIIMPERIALU, applied to the liimperial columns.
-                    TIHInfoColumn.Expression = "iif(liimperialunit='feet',liimperial + ' ft', liimperial + ' ' + liimperialunit)"
-                    TIHInfoColumn.ColumnName = "LIIMPERIALU"
+                    LIImperialUnitColumn.Expression = "iif(liimperialunit='feet',liimperial + ' ft', liimperial + ' ' + liimperialunit)"
+                    LIImperialUnitColumn.ColumnName = "LIIMPERIALU"
 
-                    TIHDataTable.Columns.Add(TIHInfoColumn)
+                    TIHDataTable.Columns.Add(LIImperialUnitColumn)
                     ' The grid shows the ID number under id_number, as the material table names it. It
                     ' comes last, so the grid's cell merging keeps its column numbers.
                     TIHDataTable.Columns.Add("id_number", GetType(String), "un_number")

@@ -6,7 +6,7 @@ Public Class clsWELVITIAData
     Private WELVITIADataSet As New DataSet
 
     Private ERGData As libVELVATECData.clsVELVATECData
-    Private tempGuidePage As clsGuidePageData
+    Private GuidePageData As clsGuidePageData
     Private HistoryData As libVELVATECData.clsVELVATECData
 
     Private Orange As clsOrange
@@ -56,7 +56,7 @@ Public Class clsWELVITIAData
 
             ' The guide page reader keeps the "orange" table itself, so it reads the same rows
             ' the DataSet holds.
-            tempGuidePage = New clsGuidePageData(WELVITIADataSet.Tables("orange"), selectedLanguage)
+            GuidePageData = New clsGuidePageData(WELVITIADataSet.Tables("orange"), selectedLanguage)
 
             ' Valid guide numbers are the strings "111" to "172" inclusive, 62 in all.
             ' checkGuide matches exact text, so "0111" or " 111" fail.
@@ -78,7 +78,7 @@ Public Class clsWELVITIAData
 
     End Sub
     Public Sub Clear()
-        tempGuidePage = Nothing
+        GuidePageData = Nothing
         selectedLanguage = Nothing
         Orange = Nothing
         TIH = Nothing
@@ -137,7 +137,7 @@ Public Class clsWELVITIAData
         Return False
     End Function
     Public Function GetGuidePage(ByVal GuideNumber As String) As clsGuidePage
-        Return tempGuidePage.GetGuidePage(GuideNumber, selectedLanguage)
+        Return GuidePageData.GetGuidePage(GuideNumber, selectedLanguage)
     End Function
     ''' <summary>
     ''' Later checks overwrite earlier ones, so a weapon (3) wins over the rest. Spilled (1)

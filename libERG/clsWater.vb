@@ -69,10 +69,10 @@ Public Class clsWater
     ''' </summary>
     Private Function ProcessWater() As DataTable
 
-        Dim t As New DataTable
+        Dim waterTable As New DataTable
         Try
 
-            Dim waterDanger As clsDangerousGood
+            Dim gasMaterial As clsDangerousGood
             Dim gasDanger As clsDangerousGood
             Dim Dr As DataRow
             Dim currentWater As clsDangerousGood
@@ -96,11 +96,11 @@ Public Class clsWater
 
                     ' The gas name, guide and UN come from the material table, looked up by the
                     ' tih_gas_produced id; only the symbol comes from this row.
-                    waterDanger = MaterialTableRef.GetMaterialInfo(gasDanger.DangerID.ToString)
+                    gasMaterial = MaterialTableRef.GetMaterialInfo(gasDanger.DangerID.ToString)
                     gasDanger.Symbol = Dr.Item("chemical_symbol").ToString
-                    gasDanger.GuideNumber = waterDanger.GuideNumber
-                    gasDanger.Name = waterDanger.Name
-                    gasDanger.UN = waterDanger.UN
+                    gasDanger.GuideNumber = gasMaterial.GuideNumber
+                    gasDanger.Name = gasMaterial.Name
+                    gasDanger.UN = gasMaterial.UN
                     gasDanger.TIH = True
                     CType(waterArray(currentKeyName), clsDangerousGood).Gas.Add(gasDanger)
                 Else
@@ -113,11 +113,11 @@ Public Class clsWater
                     currentWater.Polymerization = IIf(Dr.Item("polymerization_ind") = "1", True, False)
                     gasDanger.DangerID = Dr.Item("tih_gas_produced").ToString
 
-                    waterDanger = MaterialTableRef.GetMaterialInfo(gasDanger.DangerID.ToString)
+                    gasMaterial = MaterialTableRef.GetMaterialInfo(gasDanger.DangerID.ToString)
                     gasDanger.Symbol = Dr.Item("chemical_symbol").ToString
-                    gasDanger.GuideNumber = waterDanger.GuideNumber
-                    gasDanger.Name = waterDanger.Name
-                    gasDanger.UN = waterDanger.UN
+                    gasDanger.GuideNumber = gasMaterial.GuideNumber
+                    gasDanger.Name = gasMaterial.Name
+                    gasDanger.UN = gasMaterial.UN
                     gasDanger.TIH = True
                     currentWater.Gas.Add(gasDanger)
                     waterArray.Add(currentWater, currentKeyName)
@@ -131,47 +131,47 @@ Public Class clsWater
             currentKeyName = Nothing
             gasDanger = Nothing
             waterNameList = Nothing
-            waterDanger = Nothing
+            gasMaterial = Nothing
 
             Dim DangerNameCol As New DataColumn("dangerous_good_name_txt", GetType(System.String))
-            Dim dccNameNoAccentCol As New DataColumn("dangerous_good_name_txt_no_accent", GetType(System.String))
+            Dim NameNoAccentCol As New DataColumn("dangerous_good_name_txt_no_accent", GetType(System.String))
             Dim DangerIDCol As New DataColumn("dangerous_good_id", GetType(System.String))
             Dim UNnumberCol As New DataColumn("un_number", GetType(System.String))
-            Dim pollImd As New DataColumn("polymerization_ind", GetType(System.String))
-            Dim GuideNumber As New DataColumn("guide_number_cd", GetType(System.String))
+            Dim PolymerizationIndCol As New DataColumn("polymerization_ind", GetType(System.String))
+            Dim GuideNumberCol As New DataColumn("guide_number_cd", GetType(System.String))
             Dim gas1 As New DataColumn("gas_1", GetType(System.String))
             Dim gas1Guide As New DataColumn("gasGuide_1", GetType(System.String))
             Dim gas1dgid As New DataColumn("gasDGID_1", GetType(System.String))
             Dim gas1dgUN As New DataColumn("gasDGUN_1", GetType(System.String))
             Dim gas2 As New DataColumn("gas_2", GetType(System.String))
             Dim gas2Guide As New DataColumn("gasGuide_2", GetType(System.String))
-            Dim gas2dgnid As New DataColumn("gasDGID_2", GetType(System.String))
+            Dim gas2dgid As New DataColumn("gasDGID_2", GetType(System.String))
             Dim gas2dgUN As New DataColumn("gasDGUN_2", GetType(System.String))
             Dim gas3 As New DataColumn("gas_3", GetType(System.String))
             Dim gas3Guide As New DataColumn("gasGuide_3", GetType(System.String))
-            Dim gas3dgnid As New DataColumn("gasDGID_3", GetType(System.String))
-            Dim gas3dgunid As New DataColumn("gasDGUN_3", GetType(System.String))
+            Dim gas3dgid As New DataColumn("gasDGID_3", GetType(System.String))
+            Dim gas3dgUN As New DataColumn("gasDGUN_3", GetType(System.String))
 
             ' Gas values are written by column index, so this order must match the offsets used
             ' below: 0 to 5 are material fields, and each gas takes four columns from 6 on.
-            t.Columns.Add(DangerNameCol)
-            t.Columns.Add(dccNameNoAccentCol)
-            t.Columns.Add(DangerIDCol)
-            t.Columns.Add(UNnumberCol)
-            t.Columns.Add(pollImd)
-            t.Columns.Add(GuideNumber)
-            t.Columns.Add(gas1)
-            t.Columns.Add(gas1Guide)
-            t.Columns.Add(gas1dgid)
-            t.Columns.Add(gas1dgUN)
-            t.Columns.Add(gas2)
-            t.Columns.Add(gas2Guide)
-            t.Columns.Add(gas2dgnid)
-            t.Columns.Add(gas2dgUN)
-            t.Columns.Add(gas3)
-            t.Columns.Add(gas3Guide)
-            t.Columns.Add(gas3dgnid)
-            t.Columns.Add(gas3dgunid)
+            waterTable.Columns.Add(DangerNameCol)
+            waterTable.Columns.Add(NameNoAccentCol)
+            waterTable.Columns.Add(DangerIDCol)
+            waterTable.Columns.Add(UNnumberCol)
+            waterTable.Columns.Add(PolymerizationIndCol)
+            waterTable.Columns.Add(GuideNumberCol)
+            waterTable.Columns.Add(gas1)
+            waterTable.Columns.Add(gas1Guide)
+            waterTable.Columns.Add(gas1dgid)
+            waterTable.Columns.Add(gas1dgUN)
+            waterTable.Columns.Add(gas2)
+            waterTable.Columns.Add(gas2Guide)
+            waterTable.Columns.Add(gas2dgid)
+            waterTable.Columns.Add(gas2dgUN)
+            waterTable.Columns.Add(gas3)
+            waterTable.Columns.Add(gas3Guide)
+            waterTable.Columns.Add(gas3dgid)
+            waterTable.Columns.Add(gas3dgUN)
 
 
             Dim gasArrayPosition As Integer
@@ -183,7 +183,7 @@ Public Class clsWater
             ' which is un_number order from the query.
             For Each currentWater In waterArray
                 gasArrayPosition = 6 'Skip the 6 first column of the array, they are filled during row initialisation
-                Dr = t.NewRow
+                Dr = waterTable.NewRow
                 Dr.Item("dangerous_good_name_txt") = currentWater.Name.ToString
                 Dr.Item("dangerous_good_name_txt_no_accent") = currentWater.NameNoAccent.ToString
                 Dr.Item("un_number") = currentWater.UN.ToString
@@ -201,33 +201,33 @@ Public Class clsWater
                     Dr.Item(gasArrayPosition + 3) = gasDanger.UN.ToString
                     gasArrayPosition = gasArrayPosition + 4
                 Next
-                t.Rows.Add(Dr)
+                waterTable.Rows.Add(Dr)
             Next
-            t.TableName = "water"
+            waterTable.TableName = "water"
 
-            ProcessWater = t
+            ProcessWater = waterTable
 
 
             DangerNameCol = Nothing
             DangerIDCol = Nothing
             UNnumberCol = Nothing
-            pollImd = Nothing
-            GuideNumber = Nothing
+            PolymerizationIndCol = Nothing
+            GuideNumberCol = Nothing
             gas1 = Nothing
             gas1Guide = Nothing
             gas1dgid = Nothing
             gas1dgUN = Nothing
             gas2 = Nothing
             gas2Guide = Nothing
-            gas2dgnid = Nothing
+            gas2dgid = Nothing
             gas2dgUN = Nothing
             gas3 = Nothing
             gas3Guide = Nothing
-            gas3dgnid = Nothing
-            gas3dgunid = Nothing
+            gas3dgid = Nothing
+            gas3dgUN = Nothing
             gasArrayPosition = Nothing
             Dr = Nothing
-            t = Nothing
+            waterTable = Nothing
 
         Catch ex As Exception
             Select Case Language

@@ -9,9 +9,9 @@ Namespace PictureControl
         Public Event PictureMouseHover(sender As Object, e As EventArgs)
 
 
-        Private smallImage As New Size
+        Private smallSize As New Size
 
-        Private largeImage As New Size
+        Private largeSize As New Size
         Private m_guidenumber As Integer
 
         Public Sub New()
@@ -25,9 +25,9 @@ Namespace PictureControl
         Public Sub New(ByVal ERGImage As clsERGImage)
             InitializeComponent()
             m_guidenumber = ERGImage.ERGGuideNumber
-            smallImage = ERGImage.ERGSmall
-            largeImage = ERGImage.ERGLarge
-            Me.Size = smallImage
+            smallSize = ERGImage.ERGSmall
+            largeSize = ERGImage.ERGLarge
+            Me.Size = smallSize
             picOne.Image = ERGImage.ERGImage
 
         End Sub
@@ -46,18 +46,18 @@ Namespace PictureControl
         ''' </summary>
         Public Property Large() As Size
             Get
-                Return largeImage
+                Return largeSize
             End Get
             Set(ByVal Value As Size)
-                largeImage = Value
+                largeSize = Value
             End Set
         End Property
         Public Property Small() As Size
             Get
-                Return smallImage
+                Return smallSize
             End Get
             Set(ByVal Value As Size)
-                smallImage = Value
+                smallSize = Value
             End Set
         End Property
         Public Property GuideNumber() As Integer
