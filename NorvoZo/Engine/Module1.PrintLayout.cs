@@ -658,8 +658,6 @@ internal unsafe partial class Module1
             {
                 DetailLine* detlin = (DetailLine*)(*(int*)(d + 2060));
                 DetailLine* lastdetlin = (DetailLine*)(*(int*)(d + 2064));
-                // DetailLine records are 52 bytes, so endlin is the record just after lastdetlin.
-                DetailLine* endlin = (DetailLine*)((byte*)lastdetlin + 52);
                 Flow.Direction action;
                 if (page_is_vertical())
                 {
