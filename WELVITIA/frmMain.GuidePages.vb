@@ -646,11 +646,11 @@ Partial Public Class frmMain
 
     Private Sub SetUnits()
 
-        Dim message As String = ""
+        Dim materialText As String = ""
 
         ' The material text is saved here and written back at the end, after the TIH controls and
         ' grids have been switched to the new unit.
-        message = UcTIH3.rtbMaterial.Text
+        materialText = UcTIH3.rtbMaterial.Text
 
         ' Tag holds the unit that the next click switches to, and the button text names the other
         ' unit. French has no imperial option: the French branch forces appUnits back to METRIC
@@ -733,7 +733,7 @@ Partial Public Class frmMain
         formatDGVTIH()
         formatDGVTable3()
         UcTIH3.setLanguage(appUnits)
-        UcTIH3.rtbMaterial.Text = message
+        UcTIH3.rtbMaterial.Text = materialText
     End Sub
 
 #End Region

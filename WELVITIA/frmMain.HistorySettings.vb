@@ -59,13 +59,13 @@ Partial Public Class frmMain
         If Not historyActive Then Exit Sub
 
         Dim prodrow As DataRow
-        Dim dstHistory As DataTable
+        Dim historyTable As DataTable
         Dim tvnParentNode As TreeNode
         Dim tvnChildNode As TreeNode
         Dim dg As clsDangerousGood
 
         Dim wkKey As String = ""
-        dstHistory = WELVITIAData.GetDataSet.Tables("history")
+        historyTable = WELVITIAData.GetDataSet.Tables("history")
 
         Dim gasArray As Collection
         gasArray = WELVITIAData.GasArray()
@@ -87,7 +87,7 @@ Partial Public Class frmMain
         tvnParentNode.ImageIndex = ImageList1.Images.IndexOfKey("Find_s.gif")
         tvnParentNode.SelectedImageIndex = ImageList1.Images.IndexOfKey("Find_s.gif")
 
-        For Each prodrow In dstHistory.Rows
+        For Each prodrow In historyTable.Rows
             dg = New clsDangerousGood
             dg.UN = prodrow.Item("material_id").ToString
             dg.GuideNumber = prodrow.Item("guide_number_cd").ToString
@@ -149,7 +149,7 @@ Partial Public Class frmMain
 
         Debug.WriteLine("End LoadHistory " & Now.TimeOfDay.ToString)
 
-        dstHistory = Nothing
+        historyTable = Nothing
         prodrow = Nothing
         tvnParentNode = Nothing
         tvnChildNode = Nothing
@@ -310,10 +310,10 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' m_lang controls whether the stored language is applied. When it is False, only the other
-    ''' preferences are read.
+    ''' applyLanguage controls whether the stored language is applied. When it is False, only the
+    ''' other preferences are read.
     ''' </summary>
-    Private Sub ReadXML(Optional ByVal m_lang As Boolean = False)
+    Private Sub ReadXML(Optional ByVal applyLanguage As Boolean = False)
         Try
             Dim xmlDoc = New System.Xml.XmlDocument
             Dim nodeLanguage, nodeHistory, nodeHistoryDS As XmlNode
@@ -333,7 +333,7 @@ Partial Public Class frmMain
             nodeHistory = xmlDoc.DocumentElement.SelectSingleNode("/application/history")
             nodeHistoryDS = xmlDoc.DocumentElement.SelectSingleNode("/application/historyDS")
 
-            If m_lang Then
+            If applyLanguage Then
                 ' A stored value other than ENG, FRA or SPA leaves selectedLanguage and
                 ' My.Settings.language unchanged.
                 Select Case nodeLanguage.InnerText
@@ -393,10 +393,10 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub disableSorting(ByRef dgvName As System.Windows.Forms.DataGridView)
+    Private Sub disableSorting(ByRef grid As System.Windows.Forms.DataGridView)
         Dim dgvColumn As DataGridViewColumn
 
-        For Each dgvColumn In dgvName.Columns
+        For Each dgvColumn In grid.Columns
             dgvColumn.SortMode = DataGridViewColumnSortMode.NotSortable
         Next dgvColumn
 
