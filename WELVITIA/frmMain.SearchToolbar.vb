@@ -655,7 +655,7 @@ Partial Public Class frmMain
         End If
 
 
-        Dim t As DataTable = dvMaterial.ToTable
+        Dim materialTable As DataTable = dvMaterial.ToTable
 
         ShowStatusCaption()
 
@@ -663,9 +663,9 @@ Partial Public Class frmMain
         ' rebuilds its items.
         lstGuidePages.Tag = "noaction"
 
-        UpdateGuidePageList(t, guidenumber)
+        UpdateGuidePageList(materialTable, guidenumber)
         timerSearch.Start()
-        t = Nothing
+        materialTable = Nothing
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
