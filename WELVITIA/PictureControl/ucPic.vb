@@ -83,6 +83,7 @@ Namespace PictureControl
         Private Sub picOne_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picOne.MouseDown
             Select Case e.Button
                 Case Windows.Forms.MouseButtons.Left
+                    RaiseEvent PictureLeftClick(Me, e)
                 Case Windows.Forms.MouseButtons.Right
                     RaiseEvent PictureRightClick(Me, e)
             End Select
