@@ -255,7 +255,7 @@ Public Class TIH
                             txtSmallIsolate.Text = m_dangerGood.TIHInfo.SmallIsolateI & dist_unit
                             txtSmallProtectDay.Text = m_dangerGood.TIHInfo.SmallDayProtectI
                             txtSmallProtectNight.Text = m_dangerGood.TIHInfo.SmallNightProtectI
-                            txtLargeIsolate.Text = m_dangerGood.TIHInfo.LargeIsolateI
+                            txtLargeIsolate.Text = m_dangerGood.TIHInfo.LargeIsolateI & dist_unit
                             txtLargeProtectDay.Text = m_dangerGood.TIHInfo.LargeDayProtectI
                             txtLargeProtectNight.Text = m_dangerGood.TIHInfo.LargeNightProtectI
                         End If

@@ -23,6 +23,7 @@ Public Class SettingsTests
                            Assert.True(f.dgvTable1.Columns("spdimperial").Visible)
                            Assert.False(f.dgvTable1.Columns("spdmetric").Visible)
                            Assert.Equal("200 feet", f.UcTIH1.SmallIsolate)
+                           Assert.Equal("1000 feet", f.UcTIH1.LargeIsolate)
                            f.SetUnitsToolStripMenuItem.PerformClick()
                            Assert.Equal("IMPERIAL", Setting("unit"))
 
