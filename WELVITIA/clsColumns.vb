@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.ComponentModel
 Imports System.Windows.Forms
 Public Class clsStatusCell
@@ -6,6 +7,17 @@ Public Class clsStatusCell
     ''' This field is overwritten on every call and holds only the last image formatted.
     ''' </summary>
     Dim cellImage As Image
+
+    Private Shared ReadOnly imageCache As New Dictionary(Of String, Image)
+
+    Private Shared Function GetCachedImage(ByVal key As String) As Image
+        Dim img As Image = Nothing
+        If Not imageCache.TryGetValue(key, img) Then
+            img = frmMain.ImageList1.Images(key)
+            imageCache(key) = img
+        End If
+        Return img
+    End Function
 
     Public Sub New()
         'Must set this value type because Background colour is declared from it
@@ -22,25 +34,25 @@ Public Class clsStatusCell
                 Case "0", "2"
                     ' Keys are looked up in frmMain's ImageList1, and a missing key yields
                     ' Nothing.
-                    cellImage = frmMain.ImageList1.Images("tih.gif")
+                    cellImage = GetCachedImage("tih.gif")
                     cellStyle.BackColor = Color.FromArgb(153, 204, 153)
                     cellStyle.SelectionBackColor = Color.DarkSeaGreen
                 Case "1"
-                    cellImage = frmMain.ImageList1.Images("water.gif")
+                    cellImage = GetCachedImage("water.gif")
                     cellStyle.BackColor = Color.FromArgb(153, 204, 153)
                     cellStyle.SelectionBackColor = Color.DarkSeaGreen
                 Case "3"
-                    cellImage = frmMain.ImageList1.Images("chemical.gif")
+                    cellImage = GetCachedImage("chemical.gif")
                     cellStyle.BackColor = Color.FromArgb(153, 204, 153)
                     cellStyle.SelectionBackColor = Color.DarkSeaGreen
                 ' The style colours are left untouched here, so blank cells keep the default
                 ' background.
                 Case Else
-                    cellImage = frmMain.ImageList1.Images("blank.gif")
+                    cellImage = GetCachedImage("blank.gif")
             End Select
 
         Else
-            cellImage = frmMain.ImageList1.Images("blank.gif")
+            cellImage = GetCachedImage("blank.gif")
         End If
         Return cellImage
     End Function
