@@ -24,4 +24,11 @@ Inherits PrintController
             System.Drawing.Graphics
         Return m_parent.CreateGraphics()
     End Function
+
+    Public Overrides Sub OnEndPage(ByVal document As _
+            System.Drawing.Printing.PrintDocument, ByVal e As  _
+            System.Drawing.Printing.PrintPageEventArgs)
+        If e.Graphics IsNot Nothing Then e.Graphics.Dispose()
+        MyBase.OnEndPage(document, e)
+    End Sub
 End Class
