@@ -285,6 +285,7 @@ Partial Public Class frmMain
         ' ShowDialog blocks, so the tab switch in CheckResultsMessage happens only after the popup
         ' is closed.
         popup.ShowDialog()
+        popup.Dispose()
         popup = Nothing
     End Sub
 
