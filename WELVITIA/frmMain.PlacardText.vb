@@ -63,9 +63,9 @@ Partial Public Class frmMain
                     .ERGBold = False
                     .ERGFontSize = 7.5
                     .ERGLabelText = "CAUTION: This chart depicts only the most general shapes of road trailers and cargo transport units. "
-                    .ERGLabelText += "Emergency response personnel must be aware that there are many variations of road trailers, not"
-                    .ERGLabelText += "illustrated below, that are used for shipping chemical products. Many intermodal tanks that transport"
-                    .ERGLabelText += "liquids, solids, liquefied compressed gases, and refrigerated liquefied gases have similar silhouettes. The"
+                    .ERGLabelText += "Emergency response personnel must be aware that there are many variations of road trailers, not "
+                    .ERGLabelText += "illustrated below, that are used for shipping chemical products. Many intermodal tanks that transport "
+                    .ERGLabelText += "liquids, solids, liquefied compressed gases, and refrigerated liquefied gases have similar silhouettes. The "
                     .ERGLabelText += "suggested guides are for the most hazardous products that may be transported in these trailer types."
                     AddLabel(currentPlacardLabel)
                 End With
@@ -1035,8 +1035,8 @@ Partial Public Class frmMain
                     .ERGCentered = False
                     .ERGBold = True
                     .ERGFontSize = 8
-                    ' The two pieces are joined with no space between "producto" and "contenido".
-                    .ERGLabelText = "Las guías recomendadas deben considerarse como el último recurso en caso de que el producto"
+                    ' The first piece ends with a space, so "producto" and "contenido" stay separate.
+                    .ERGLabelText = "Las guías recomendadas deben considerarse como el último recurso en caso de que el producto "
                     .ERGLabelText += "contenido en el remolque no pueda identificarse de otra manera." & vbCrLf
                     ' PTMA, defined here, is the abbreviation used by the Spanish truck bullets
                     ' below.

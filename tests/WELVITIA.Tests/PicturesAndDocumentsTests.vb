@@ -18,6 +18,7 @@ Public Class PicturesAndDocumentsTests
                            f.btnRoad1.PerformClick()
                            Assert.True(f.pnlRoad.Visible)
                            Dim heading = f.pnlRoad.Controls.OfType(Of Label).First(Function(l) l.Text = "ROAD TRAILER IDENTIFICATION CHART")
+                           Assert.Contains(f.pnlRoad.Controls.OfType(Of Label), Function(l) l.Text.Contains("road trailers, not illustrated below, that are used for shipping chemical products. Many intermodal tanks that transport liquids"))
                            ' Hovering a caption shows its text enlarged.
                            MainWindow.Raise(heading, "OnMouseHover", EventArgs.Empty)
                            Assert.True(f.lblTextLarge.Visible)
