@@ -33,9 +33,12 @@ Partial Public Class frmMain
                         memDC.ReleaseHdc(hdc1)
                         ' This puts the bitmap on the system clipboard, replacing whatever the
                         ' user had there. Paste then reads it back into rtbPrint.
-                        Clipboard.SetDataObject(Surface)
+                        Clipboard.SetDataObject(Surface, True)
                         rtbPrint.Paste()
 
+                        g.Dispose()
+                        memDC.Dispose()
+                        Surface.Dispose()
                         g = Nothing
                         Surface = Nothing
                         memDC = Nothing
@@ -53,8 +56,11 @@ Partial Public Class frmMain
                         memDC.ReleaseHdc(hdc1)
                         ' The title image is pasted at the caret, which has moved past anything
                         ' pasted before it.
-                        Clipboard.SetDataObject(Surface, False)
+                        Clipboard.SetDataObject(Surface, True)
                         rtbPrint.Paste()
+                        g.Dispose()
+                        memDC.Dispose()
+                        Surface.Dispose()
                         g = Nothing
                         Surface = Nothing
                         memDC = Nothing
