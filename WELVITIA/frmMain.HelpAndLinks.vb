@@ -164,6 +164,7 @@ Partial Public Class frmMain
         End Select
         newMsg.mbMessageIcon = frmMessageBox.eMessageIcon.Information
         newMsg.ShowDialog()
+        newMsg.Dispose()
         newMsg = Nothing
         strMessage = Nothing
 
@@ -198,6 +199,7 @@ Partial Public Class frmMain
         End Select
         newMsg.mbMessageIcon = frmMessageBox.eMessageIcon.Information
         newMsg.ShowDialog()
+        newMsg.Dispose()
 
         newMsg = Nothing
         strMessage = Nothing
@@ -361,6 +363,7 @@ Partial Public Class frmMain
                             New frmMessageBox(strMessage, msgHeader, msgOKText, DialogResult.OK, "",
                             DialogResult.Cancel, 300, 120, True, "ENG", False)
             polyMSgBox.ShowDialog()
+            polyMSgBox.Dispose()
 
         End If
 
@@ -442,6 +445,7 @@ Partial Public Class frmMain
                             New frmMessageBox(strMessage, msgHeader, msgOKText, DialogResult.OK, "",
                             DialogResult.Cancel, 300, 120, True, "ENG", False)
             polyMSgBox.ShowDialog()
+            polyMSgBox.Dispose()
 
         End If
 
