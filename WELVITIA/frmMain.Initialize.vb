@@ -92,7 +92,7 @@ Partial Public Class frmMain
             dbPath = "Data Source = " & dbPath
             WELVITIAData = New libERG.clsWELVITIAData(dbPath, dbHistoryPath, selectedLanguage)
         Catch ex As Exception
-            ' The failure is only reported, not rethrown, and Initialize carries on. Everything
+            ' The failure is reported and then rethrown, so Initialize stops here. Everything
             ' below, from GetName to the DataViews, assumes WELVITIAData was created. A language
             ' code other than ENG, FRA or SPA shows no message at all.
             Select Case selectedLanguage
@@ -104,6 +104,7 @@ Partial Public Class frmMain
                 Case "SPA"
                     MessageBox.Show("-20010: Se ha producido un error cuando se establece la conexión a la base de datos, " & ex.Message)
             End Select
+            Throw
 
 
         End Try
@@ -167,6 +168,7 @@ Partial Public Class frmMain
                 Case "SPA"
                     MessageBox.Show("-20011: Se ha producido un error al cargar los cuadros, " & ex.Message)
             End Select
+            Throw
         End Try
 
         ' Progress moves through 10, 30, 50, 70, 80, 90 and 100 over this method, then returns to
