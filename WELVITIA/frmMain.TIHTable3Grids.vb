@@ -55,6 +55,7 @@ Partial Public Class frmMain
                 ' ShowDialog blocks, so history, navigation and the guide page wait until the
                 ' warning is closed.
                 mess.ShowDialog()
+                mess.Dispose()
             End If
 
             ' WriteHistory receives dg before Language is assigned below.
@@ -177,10 +178,10 @@ Partial Public Class frmMain
             strCirc = e.Value.ToString().TrimEnd(New Char() {})
             If strCirc <> "" Then
                 ' Only the first <b>...</b> pair is honoured; later tags are stripped and their
-                ' text drawn in whichever font is current. With no <b> in the text, ibold is -1
+                ' text drawn in whichever font is current. With no <b> in the text, ibold is 0
                 ' and iunbold is -3, neither of which the 1-based loop index reaches, so the whole
                 ' text stays regular.
-                ibold = strCirc.IndexOf("<b>")
+                ibold = strCirc.IndexOf("<b>") + 1
                 ' The 2 converts the tag's position into a 1-based index in the stripped text. For
                 ' example, in "ab<b>cd</b>ef" the "</b>" is at 7 and the value is 5, which is the
                 ' position of "e" once the three "<b>" characters are removed.
@@ -204,14 +205,15 @@ Partial Public Class frmMain
                     ' Each one-character MeasureText result includes padding. Taking 7 pixels off
                     ' each step keeps the letters from drawing widely spaced.
                     x1 = CInt(x1 + size1.Width - 7)
-                    ' The wrap test compares x1, a grid coordinate, with the cell's width plus 70.
-                    ' Moving this column therefore changes where lines break.
-                    If x1 >= e.CellBounds.Width + 70 Then
+                    ' The wrap test compares x1, a grid coordinate, with the cell's right edge in
+                    ' grid coordinates.
+                    If x1 >= e.CellBounds.Right Then
                         y1 = CInt(y1 + size1.Height)
                         x1 = e.CellBounds.X
                     End If
                 Next
             End If
+            boldFont.Dispose()
         Else
             e.PaintBackground(e.ClipBounds, True)
             e.PaintContent(e.ClipBounds)
@@ -622,10 +624,11 @@ Partial Public Class frmMain
         If selectedLanguage = "FRA" Then
             Dim colname As String = dgvTable3.Columns(e.ColumnIndex).Name.ToLower()
             Select Case colname
-                ' Only these four names are converted; the pd* and pn* columns set up by
-                ' formatDGVTable3 keep their decimal points. For example, "0.5" becomes "0,5".
+                ' Only these metric distance columns of both table 3 layouts are converted.
+                ' For example, "0.5" becomes "0,5".
                 ' Only the displayed value changes, not the bound data.
-                Case "spdmetric", "spnmetric", "lpdmetric", "lpnmetric"
+                Case "spdmetric", "spnmetric", "lpdmetric", "lpnmetric",
+                     "fidmetric", "pdlmetric", "pdmmetric", "pdhmetric", "pnlmetric", "pnmmetric", "pnhmetric"
                     e.Value = e.Value.ToString().Replace(".", ",")
             End Select
         End If
