@@ -73,6 +73,7 @@ Partial Public Class frmMain
                     DialogResult.Cancel, 300, 120, True, "ENG", False)
 
                 message.ShowDialog()
+                message.Dispose()
             End If
 
             'Write query and date to History.xml
@@ -156,10 +157,10 @@ Partial Public Class frmMain
 
             If stringToPrint <> "" Then
 
-                ' IndexOf returns -1 when a tag is missing, so startB becomes -1 and endB -3;
+                ' IndexOf returns -1 when a tag is missing, so startB becomes 0 and endB -3;
                 ' neither matches a loop index from 1 and the whole string is drawn in the default
                 ' font.
-                startB = stringToPrint.IndexOf("<b>")
+                startB = stringToPrint.IndexOf("<b>") + 1
                 ' The 2 is subtracted because the closing tag's position is counted before the
                 ' 3-character "<b>" is removed, and the loop below counts from 1. For
                 ' "ab<b>cd</b>e", "</b>" is at 7, so endB is 5 and the font switches back on "e"
@@ -185,9 +186,9 @@ Partial Public Class frmMain
                     ' drawn, so each character needs its own measurement.
                     size = TextRenderer.MeasureText(thechar, outputFont)
                     cellLoc = CInt(cellLoc + size.Width - 7)
-                    ' When a line runs past the limit, drawing returns to the cell's left edge and
-                    ' moves down by one character height.
-                    If cellLoc >= e.CellBounds.Width + 30 Then
+                    ' When a line runs past the cell's right edge, drawing returns to the cell's
+                    ' left edge and moves down by one character height.
+                    If cellLoc >= e.CellBounds.Right Then
 
                         cellLine = CInt(cellLine + size.Height)
                         cellLoc = e.CellBounds.X
@@ -195,6 +196,7 @@ Partial Public Class frmMain
                 Next
 
             End If
+            boldFont.Dispose()
         Else
             'Paint the cell as usual
             e.PaintBackground(e.ClipBounds, True)
@@ -411,6 +413,7 @@ Partial Public Class frmMain
                         message = New frmMessageBox(mbMessageText, mbCaption, mbAcceptTxt, DialogResult.OK, "", _
                         DialogResult.Cancel, 300, 120, True, "ENG", False)
                         message.ShowDialog()
+                        message.Dispose()
                         message = Nothing
                     End If
 
