@@ -375,7 +375,7 @@ Partial Public Class frmMain
         lstGuidePages.Tag = "noaction"
 
         'select guide page in list box, if necessary
-        If lstGuidePages.Items.Count = 62 Then
+        If lstGuidePages.Items.Count = 64 Then
             lstGuidePages.SelectedIndex = Val(newGuidePage.Material.GuideNumber) - 111
         Else
             Dim searchIndex As Integer = 0
