@@ -141,6 +141,14 @@ Partial Public Class frmMain
         Next
         c = Nothing
 
+        DisposePanelControls(pnlPlacards1)
+        DisposePanelControls(pnlPlacards2)
+        DisposePanelControls(pnlRail)
+        DisposePanelControls(pnlRoad)
+        DisposePanelControls(pnlRail2)
+        DisposePanelControls(pnlRoad2)
+        DisposePanelControls(pnlRoad3)
+
         pnlPlacards1.Controls.Clear()
         pnlPlacards2.Controls.Clear()
 
@@ -203,6 +211,12 @@ Partial Public Class frmMain
 
         Initialize()
         ResizeDataGridRows()
+    End Sub
+
+    Private Sub DisposePanelControls(ByVal pnl As Control)
+        Do While pnl.Controls.Count > 0
+            pnl.Controls(0).Dispose()
+        Loop
     End Sub
 
     Private Sub ResizeDataGridRows()
@@ -544,6 +558,7 @@ Partial Public Class frmMain
                             dvTIH.RowFilter = "un_number=" + tstxtSearch.Text
                             dvTable3.RowFilter = "un_number=" + tstxtSearch.Text
                             dvWater.RowFilter = "un_number=" + tstxtSearch.Text
+                            dvChemical.RowFilter = "un_number=" + tstxtSearch.Text
                         Else
 
                             Dim tmpSearch As String = EscapeSQL(tstxtSearch.Text)

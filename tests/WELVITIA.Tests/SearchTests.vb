@@ -17,6 +17,9 @@ Public Class SearchTests
                            Assert.Equal("2 result(s)", main.Form.ToolStripStatusLabel1.Text)
                            main.Search("5102")
                            Assert.Equal({"Chlorovane, compressed"}, Listed(main, "dangerous_good_name_txt"))
+                           ' An ID search filters the chemical weapons list too, in place of the name searched before.
+                           main.Search("5301")
+                           Assert.Single(MainWindow.VisibleRows(main.Form.dgvChemical))
                            ' The blue list is in name order with the name first; the yellow list in ID order with the ID first.
                            main.Search("")
                            main.Form.tsbtnBlueOrder.PerformClick()
