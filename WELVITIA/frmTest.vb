@@ -6,6 +6,10 @@ Public Class frmTest
 
     Private Sub btnCopyFrom_Click(sender As Object, e As EventArgs) Handles btnCopyFrom.Click
         ' Assigning Rtf parses the text as RTF, so malformed code throws.
-        rtbTest.Rtf = txtRTF.Text
+        Try
+            rtbTest.Rtf = txtRTF.Text
+        Catch ex As ArgumentException
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 End Class
