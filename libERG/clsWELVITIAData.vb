@@ -72,6 +72,8 @@ Public Class clsWELVITIAData
                     Throw New Exception("-11010: Une erreur s'est produite lors de l'initialisation d'une WELVITIAData classe, " & ex.Message)
                 Case "SPA"
                     Throw New Exception("-11010: Se ha producido un error mientras se inicializa un WELVITIAData clase, " & ex.Message)
+                Case Else
+                    Throw New Exception("-11010: An error occured while initializing a WELVITIAData class, " & ex.Message)
             End Select
         Finally
         End Try
@@ -92,6 +94,8 @@ Public Class clsWELVITIAData
         WELVITIADataSet = Nothing
         ERGData.Close()
         ERGData = Nothing
+        HistoryData.Close()
+        HistoryData = Nothing
     End Sub
     Public ReadOnly Property GetDataSet() As DataSet
         Get

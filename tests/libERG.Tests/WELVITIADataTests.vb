@@ -195,8 +195,7 @@ Public Class WELVITIADataTests
         Dim ex = Assert.Throws(Of Exception)(Function() New libERG.clsOrange(source, "DEU"))
         Assert.StartsWith("-16011", ex.Message)
         source.Close()
-        ' clsWELVITIAData reports its errors in ENG, FRA or SPA only: for another language the
-        ' loaders' error is dropped and the data set stays empty.
-        Assert.Equal(0, Build("DEU").GetDataSet.Tables.Count)
+        ' clsWELVITIAData passes the loaders' error on, in English for another language.
+        Assert.StartsWith("-11010", Assert.Throws(Of Exception)(Function() Build("DEU")).Message)
     End Sub
 End Class
