@@ -30,6 +30,8 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 						Throw New Data.DataException("-30010: Une erreur s'est produite lors de la tentative de se connecter à la base de données")
 					Case "SPA"
 						Throw New Data.DataException("-30010: Se ha producido un error al intentar conectarse a la base de datos")
+					Case Else
+						Throw New Data.DataException("-30010: An error occured while trying to connect to the database")
 				End Select
 			End Try
 		Else
@@ -40,6 +42,8 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30011: Chaîne de connexion est vide")
 				Case "SPA"
 					Throw New Data.DataException("-30011: Cadena de conexión está en blanco")
+				Case Else
+					Throw New Data.DataException("-30011: Connection string is blank")
 			End Select
 		End If
 	End Sub
@@ -63,6 +67,8 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30020: Une erreur s'est produite lors de la tentative de fermer la connexion à la base de données")
 				Case "SPA"
 					Throw New Data.DataException("-30020: Se ha producido un error al intentar cerrar la conexión a la base de datos")
+				Case Else
+					Throw New Data.DataException("-30020: An error occured while trying to close the connection to the database")
 			End Select
 		Finally
 			If Not SQLCE_DataAdapter Is Nothing Then SQLCE_DataAdapter = Nothing
@@ -86,6 +92,8 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30030: Impossible de commencer la transaction")
 				Case "SPA"
 					Throw New Data.DataException("-30030: No se puede iniciar la transacción")
+				Case Else
+					Throw New Data.DataException("-30030: Unable to begin transaction")
 			End Select
 		End Try
 	End Sub
@@ -104,6 +112,8 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30040: Impossible d'appliquer la transaction")
 				Case "SPA"
 					Throw New Data.DataException("-30040: No es posible la transacción")
+				Case Else
+					Throw New Data.DataException("-30040: Unable to commit transaction")
 			End Select
 		End Try
 	End Sub
@@ -122,6 +132,8 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30050: Impossible de restaurer la transaction")
 				Case "SPA"
 					Throw New Data.DataException("-30050: No se puede revertir la transacción")
+				Case Else
+					Throw New Data.DataException("-30050: Unable to rollback transaction")
 			End Select
 		End Try
 	End Sub
@@ -143,10 +155,12 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 				rtnVal = SQLCEExecute.ExecuteNonQuery
 			End If
 			DataCommit()
+			SQLCETrans.Dispose()
 		Catch ex As Exception
 			' The rollback runs before the message is thrown, so a failed statement leaves no
 			' partial changes.
 			DataRollBack()
+			SQLCETrans.Dispose()
 			rtnVal = -9999
 			Select Case Language
 				Case "ENG"
@@ -155,7 +169,11 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30060: Une erreur s'est produite lors de l'exécution d'une commande SQL")
 				Case "SPA"
 					Throw New Data.DataException("-30060: Se ha producido un error mientras que la ejecución de una de sentencias SQL")
+				Case Else
+					Throw New Data.DataException("-30060: An error occured while executing an SQL command")
 			End Select
+		Finally
+			If Not SQLCEExecute Is Nothing Then SQLCEExecute.Dispose()
 		End Try
 		Return rtnVal
 	End Function
@@ -178,9 +196,11 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30070: Une erreur s'est produite lors de l'exécution d'une commande SQL")
 				Case "SPA"
 					Throw New Data.DataException("-30070: Se ha producido un error mientras que la ejecución de una de sentencias SQL")
+				Case Else
+					Throw New Data.DataException("-30070: An error occured while executing an SQL command")
 			End Select
 		Finally
-			SQLCE_DataAdapter = Nothing
+			ReleaseAdapter()
 		End Try
 	End Function
 	Public Overrides Function GetDataTable(ByVal m_sqlstring As String) As System.Data.DataTable
@@ -198,9 +218,11 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30080: Une erreur s'est produite lors de l'exécution d'une commande SQL")
 				Case "SPA"
 					Throw New Data.DataException("-30080: Se ha producido un error mientras que la ejecución de una de sentencias SQL")
+				Case Else
+					Throw New Data.DataException("-30080: An error occured while executing an SQL command")
 			End Select
 		Finally
-			SQLCE_DataAdapter = Nothing
+			ReleaseAdapter()
 		End Try
 	End Function
 	Public Overrides Function GetOneField(ByVal m_sqlstring As String) As String
@@ -224,11 +246,19 @@ Public Class clsSQLCEData : Inherits libVELVATECData.clsVELVATECData
 					Throw New Data.DataException("-30090: Une erreur s'est produite lors de l'exécution d'une commande SQL")
 				Case "SPA"
 					Throw New Data.DataException("-30090: Se ha producido un error mientras que la ejecución de una de sentencias SQL")
+				Case Else
+					Throw New Data.DataException("-30090: An error occured while executing an SQL command")
 			End Select
 		Finally
-			SQLCE_DataAdapter = Nothing
+			ReleaseAdapter()
 		End Try
 	End Function
+	Private Sub ReleaseAdapter()
+		If SQLCE_DataAdapter Is Nothing Then Return
+		If Not SQLCE_DataAdapter.SelectCommand Is Nothing Then SQLCE_DataAdapter.SelectCommand.Dispose()
+		SQLCE_DataAdapter.Dispose()
+		SQLCE_DataAdapter = Nothing
+	End Sub
 	''' <summary>
 	''' The dataset is only held here. Close sets it to Nothing.
 	''' </summary>
