@@ -252,6 +252,7 @@ Partial Public Class frmMain
                 End Select
                 polymerizationBox = New frmMessageBox(strMsg, strCaption, strAcceptText, DialogResult.OK, "", DialogResult.Cancel, 300, 120, True, "ENG", False)
                 polymerizationBox.ShowDialog()
+                polymerizationBox.Dispose()
             End If
 
             Select Case selectedLanguage
