@@ -578,11 +578,11 @@ Partial Public Class frmMain
     End Sub
     Private Sub LoadPages(ByVal worker As BackgroundWorker, ByVal e As DoWorkEventArgs)
 
-        Dim x As Integer = 0
-        Dim y As Integer = 0
-        Dim j As Integer = 0
+        Dim guideNumber As Integer = 0
+        Dim lastProgress As Integer = 0
+        Dim loaded As Integer = 0
 
-        For x = 111 To 174
+        For guideNumber = 111 To 174
 
             ' On cancellation, e.Cancel is set and the remaining slots keep whatever they held
             ' before.
@@ -591,35 +591,35 @@ Partial Public Class frmMain
                 Exit For
             Else
 
-                j = j + 1
+                loaded = loaded + 1
 
-                If x Mod 10 = 0 Then
-                    ' Progress is only reported when x is 120, 130 … 170, so j is 10 … 60. For
-                    ' example, 60 / 63 * 100 = 95.2 converts to 95, so the bar never reaches 100
-                    ' here. RunWorkerCompleted resets it to 0 instead.
-                    Dim p As Integer = j / 63 * 100
+                If guideNumber Mod 10 = 0 Then
+                    ' Progress is only reported when guideNumber is 120, 130 … 170, so loaded is
+                    ' 10 … 60. For example, 60 / 63 * 100 = 95.2 converts to 95, so the bar never
+                    ' reaches 100 here. RunWorkerCompleted resets it to 0 instead.
+                    Dim progress As Integer = loaded / 63 * 100
 
-                    If p > y Then
-                        worker.ReportProgress(p)
-                        y = p
+                    If progress > lastProgress Then
+                        worker.ReportProgress(progress)
+                        lastProgress = progress
                     End If
 
                 End If
 
                 'make sure the guidepage object is new!
-                guidePages(x - 111) = New clsGuidePage
-                ' The slot is x - 111, so guides 111 to 174 fill indices 0 to 63, and guidePages
-                ' must hold at least 64 entries.
-                guidePages(x - 111) = WELVITIAData.GetGuidePage(x)
+                guidePages(guideNumber - 111) = New clsGuidePage
+                ' The slot is guideNumber - 111, so guides 111 to 174 fill indices 0 to 63, and
+                ' guidePages must hold at least 64 entries.
+                guidePages(guideNumber - 111) = WELVITIAData.GetGuidePage(guideNumber)
 
             End If
 
         Next
 
         'dispose variables
-        x = Nothing
-        y = Nothing
-        j = Nothing
+        guideNumber = Nothing
+        lastProgress = Nothing
+        loaded = Nothing
     End Sub
 #End Region
 
