@@ -569,14 +569,14 @@ Partial Public Class frmMain
             ' D".
             If PivotCell.Value.ToString = vTargetCell.Value.ToString AndAlso PivotCell.Value.ToString = vTargetCell2.Value.ToString Then
 
-                ' Columns 13 and 21 read the second piece, so a shared value needs at least two
-                ' space-separated words.
+                ' Columns 13 and 21 read the second piece; like columns 14 and 22 with fewer pieces,
+                ' they keep a one-word value whole.
                 Dim lineArray() As String = vTargetCell.Value.ToString.Split(" "c)
 
                 If e.ColumnIndex = 13 Or e.ColumnIndex = 21 Then
                     ' e.Value here comes from the raw cell value, so it replaces any comma
                     ' substitution made above for the same cell.
-                    e.Value = lineArray(1)
+                    If lineArray.Length > 1 Then e.Value = lineArray(1)
                     e.FormattingApplied = True
                 Else
                     If e.ColumnIndex = 12 Or e.ColumnIndex = 26 Then

@@ -15,6 +15,12 @@ Public Class TablesTests
                            Assert.Equal("100 m", row.Cells("simetric").FormattedValue)
                            Assert.Equal("11.0+ km", row.Cells("lpnmetric").FormattedValue)
                            Assert.Equal({"id_number", "guide_number_cd", "NameCircumstance", "simetric", "spdmetric", "spnmetric", "limetric", "lpdmetric", "lpnmetric"}, MainWindow.VisibleColumns(f.dgvTable1))
+                           ' With no large-spill distances, the three empty cells merge and stay empty.
+                           Dim data = CType(row.DataBoundItem, DataRowView).Row
+                           For Each name In {"limetric", "lpdmetric", "lpnmetric"}
+                               data(name) = DBNull.Value
+                           Next
+                           Assert.Equal("", row.Cells("lpdmetric").FormattedValue.ToString())
 
                            f.tsbtnUnits.PerformClick()
                            main.Pump()
