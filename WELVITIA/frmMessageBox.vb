@@ -20,6 +20,8 @@ Public Class frmMessageBox
         'This call is required by the Windows Form Designer.
         InitializeComponent()
         'Add any initialization after the InitializeComponent() call
+        Me.mbAcceptValue = Windows.Forms.DialogResult.OK
+        Me.mbCancelValue = Windows.Forms.DialogResult.Cancel
         Me.StartPosition = FormStartPosition.CenterScreen
     End Sub
     Public Sub New(ByVal message As String, ByVal caption As String, ByVal acceptText As String, ByVal rsltAccept As DialogResult, ByVal cancelText As String, Optional ByVal rsltCancel As DialogResult = Windows.Forms.DialogResult.Cancel, Optional ByVal mbWidth As Integer = 200, Optional ByVal mbHeight As Integer = 120, Optional ByVal mbBeep As Boolean = False, Optional ByVal language As String = "ENG", Optional ByVal scroll As Boolean = False)
@@ -218,12 +220,12 @@ Public Class frmMessageBox
 
 
     Private Sub btnAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccept.Click
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.DialogResult = Me.mbAcceptValue
         Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.DialogResult = Me.mbCancelValue
         Me.Close()
     End Sub
 

@@ -14,6 +14,24 @@ Public Class GuidePageTests
         End With
     End Function
 
+    ''' <summary>Clicks a message box's accept or cancel button and gives the result it closed with.</summary>
+    Private Shared Function Click(box As WELVITIA.frmMessageBox, accept As Boolean) As DialogResult
+        box.Show()
+        If accept Then box.btnAccept.PerformClick() Else box.btnCancel.PerformClick()
+        Return box.DialogResult
+    End Function
+
+    <Fact>
+    Public Sub MessageBoxButtonsCloseWithTheResultsTheBoxWasBuiltWith()
+        MainWindow.Run(Sub(main)
+                           ' The shared box that asks whether a material was spilled in water: OK is yes.
+                           Assert.Equal(DialogResult.OK, Click(New WELVITIA.frmMessageBox(), True))
+                           Assert.Equal(DialogResult.Cancel, Click(New WELVITIA.frmMessageBox(), False))
+                           Assert.Equal(DialogResult.Yes, Click(New WELVITIA.frmMessageBox("Spilled?", "", "Yes", DialogResult.Yes, "No", DialogResult.No), True))
+                           Assert.Equal(DialogResult.No, Click(New WELVITIA.frmMessageBox("Spilled?", "", "Yes", DialogResult.Yes, "No", DialogResult.No), False))
+                       End Sub)
+    End Sub
+
     <Fact>
     Public Sub OpeningAMaterialShowsItsGuidePageDistancesAndHistory()
         MainWindow.Run(Sub(main)
