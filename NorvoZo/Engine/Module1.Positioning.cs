@@ -112,7 +112,7 @@ internal partial class Module1 {
             case 3: {
                 *(int*)((nint)state + 2180) = jq((ᜌ*)((nint)state + 12));
                 *(int*)((nint)state + 2184) = *(int*)((nint)state + 1744);
-                *(int*)((nint)state + 2188) = (int)((uint)(*(int*)((nint)state + 2180) - *(int*)((nint)state + 2068) * *(int*)((nint)state + 1736)) / (uint)(*(int*)((nint)state + 1736) - 1));
+                *(int*)((nint)state + 2188) = (int)((*(int*)((nint)state + 2180) - *(int*)((nint)state + 2068) * *(int*)((nint)state + 1736)) / (*(int*)((nint)state + 1736) - 1));
                 *(int*)((nint)state + 2188) = *(int*)((nint)state + 2188) > 0 ? *(int*)((nint)state + 2188) : 0;
                 *(int*)((nint)state + 2228) = *(int*)line;
                 *(int*)((nint)state + 2084) = (int)((uint)(*(int*)((nint)state + 2052) * *(int*)((nint)state + 2180)) / (uint)(*(int*)((nint)state + 1736)));
@@ -139,7 +139,7 @@ internal partial class Module1 {
                 }
                 if (*(int*)((nint)state + 2080) > *(int*)line) {
                     span = *(int*)((nint)state + 2068) + *(int*)line - *(int*)((nint)state + 2080);
-                    *(int*)((nint)state + 2188) = (int)((uint)(*(int*)((nint)state + 2180) - span * *(int*)((nint)state + 1736)) / (uint)(*(int*)((nint)state + 1736) - 1));
+                    *(int*)((nint)state + 2188) = (int)((*(int*)((nint)state + 2180) - span * *(int*)((nint)state + 1736)) / (*(int*)((nint)state + 1736) - 1));
                     *(int*)((nint)state + 2188) = *(int*)((nint)state + 2188) > 0 ? *(int*)((nint)state + 2188) : 0;
                     *(int*)((nint)state + 2080) = *(int*)line;
                 }
@@ -160,7 +160,7 @@ internal partial class Module1 {
             case 4: {
                 *(int*)((nint)state + 2180) = jq((ᜌ*)((nint)state + 12));
                 *(int*)((nint)state + 2184) = *(int*)((nint)state + 1744);
-                *(int*)((nint)state + 2188) = (int)((uint)(*(int*)((nint)state + 2180) - *(int*)((nint)state + 2068) * *(int*)((nint)state + 1736)) / (uint)(*(int*)((nint)state + 1736) - 1));
+                *(int*)((nint)state + 2188) = (int)((*(int*)((nint)state + 2180) - *(int*)((nint)state + 2068) * *(int*)((nint)state + 1736)) / (*(int*)((nint)state + 1736) - 1));
                 *(int*)((nint)state + 2188) = *(int*)((nint)state + 2188) > 0 ? *(int*)((nint)state + 2188) : 0;
                 *(int*)((nint)state + 2224) = baseOffset - *(int*)((nint)line + 8);
                 *(int*)((nint)state + 2228) = ᜀ(line);
@@ -183,7 +183,7 @@ internal partial class Module1 {
                 }
                 if (*(int*)((nint)state + 2084) < *(int*)((nint)state + 2228)) {
                     span = *(int*)((nint)state + 2068) + *(int*)((nint)state + 2080) - *(int*)line;
-                    *(int*)((nint)state + 2188) = (int)((uint)(*(int*)((nint)state + 2180) - span * *(int*)((nint)state + 1736)) / (uint)(*(int*)((nint)state + 1736) - 1));
+                    *(int*)((nint)state + 2188) = (int)((*(int*)((nint)state + 2180) - span * *(int*)((nint)state + 1736)) / (*(int*)((nint)state + 1736) - 1));
                     *(int*)((nint)state + 2188) = *(int*)((nint)state + 2188) > 0 ? *(int*)((nint)state + 2188) : 0;
                     *(int*)((nint)state + 2084) = *(int*)((nint)state + 2228);
                 }
